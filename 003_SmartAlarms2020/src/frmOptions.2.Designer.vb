@@ -1,0 +1,54 @@
+Partial Class frmOptions
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbnCleverSign As RadioButton
+    Friend WithEvents tpCleverSign As TabPage
+    Friend WithEvents btnProspect As Button
+    Friend WithEvents rbnSiren As RadioButton
+    Friend WithEvents tpSiren As TabPage
+    Friend WithEvents rbnCheckTestWeb As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnCheckOrefWeb As System.Windows.Forms.RadioButton
+    Friend WithEvents lblAlarms As System.Windows.Forms.Label
+    Friend WithEvents nudAlarmSound As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents btnPlaySiren As System.Windows.Forms.Button
+    Friend WithEvents lblAlarmSound As System.Windows.Forms.Label
+    Friend WithEvents btnAlarmSound As System.Windows.Forms.Button
+    Friend WithEvents rbnDontCheck As System.Windows.Forms.RadioButton
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtAreaName As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cmbYishuvim As System.Windows.Forms.ComboBox
+    Friend WithEvents chkInternet As System.Windows.Forms.CheckBox
+    Friend WithEvents btnShowDrives As System.Windows.Forms.Button
+    Friend WithEvents chkShowRestartBtn As System.Windows.Forms.CheckBox
+    Friend WithEvents lblVolume_UserAlram As System.Windows.Forms.Label
+    Friend WithEvents nudMauelBellVolume As System.Windows.Forms.NumericUpDown
+    Friend WithEvents grpUserAlarm As System.Windows.Forms.GroupBox
+    Friend WithEvents grpMusicFolder As System.Windows.Forms.GroupBox
+    Friend WithEvents btnSelMusicDirectory As System.Windows.Forms.Button
+    Friend WithEvents lblVolume_MusicFolder As System.Windows.Forms.Label
+    Friend WithEvents nudMusicDir As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblMusicDirectory As System.Windows.Forms.Label
+    Friend WithEvents btnPlayMusicFolder As System.Windows.Forms.Button
+    Friend WithEvents rbnCalendar As System.Windows.Forms.RadioButton
+    Friend WithEvents tpCalendar As System.Windows.Forms.TabPage
+    Friend WithEvents tpManuelBellAudioDevices As System.Windows.Forms.TabPage
+    Friend WithEvents tpMusicFolder As System.Windows.Forms.TabPage
+    Friend WithEvents rbnMusicFolder As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnManuelBell_audioDevices As System.Windows.Forms.RadioButton
+    Friend WithEvents rbnArabic As System.Windows.Forms.RadioButton
+    Friend WithEvents lblAdvanceOptions As System.Windows.Forms.Label
+    Friend WithEvents btnInstallFonts As System.Windows.Forms.Button
+    Friend WithEvents btnPassword As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtSupportPhone As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtAreaCode As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtYishuvCode As System.Windows.Forms.TextBox
+    Friend WithEvents txtPass As System.Windows.Forms.TextBox
+    Friend WithEvents pnlSiren As System.Windows.Forms.Panel
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtMp3Converter As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class frmOptions
+    Inherits System.Windows.Forms.Form
+
+End Class
