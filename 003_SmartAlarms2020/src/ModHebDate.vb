@@ -1141,7 +1141,7 @@ Public Module ModHebDate
         ' Added only on a Monday or Thursday, in the weeks whose Parasha starts with one of the
         ' six names below.
         If DayNamePro.Shovavim And (Wd = 2 Or Wd = 5) Then
-            Dim parasha As String = Split(Parasha(Hdate, Chool), " ")(0)
+            Dim parasha As String = Split(ModHebDate.Parasha(Hdate, Chool), " ")(0)
             Select Case parasha
                 Case "שמות", "וארא", "בא", "בשלח", "יתרו", "משפטים"
                     X = AddComma(X, "שובבי״ם")

@@ -28,11 +28,11 @@ Public Class frmDisplay
             ' Any other language leaves the previous text in place.
             Select Case pSettings.InterfaceLanguage
 
-                Case eLanguage.Hebrew
+                Case cLanguage.Hebrew
                     lblHoliday.Text = "אין אירועים היום" & vbCrLf & myHolidayName
-                Case eLanguage.Arabic
+                Case cLanguage.Arabic
                     lblHoliday.Text = "لا توجد أحداث لليوم" & vbCrLf & myHolidayName
-                Case eLanguage.English
+                Case cLanguage.English
                     lblHoliday.Text = "There are no events today" & vbCrLf & myHolidayName
             End Select
         End Set

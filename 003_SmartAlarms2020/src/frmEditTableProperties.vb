@@ -52,13 +52,13 @@ Public Class frmEditTableProperties
             btnOK.Text = cDictionary.SelectValue("אשר", InterfaceLanguage)
             cmbPriority.Items.AddRange(New Object() {cDictionary.SelectValue("ברירת המחדל", InterfaceLanguage), cDictionary.SelectValue("עדיפות ראשונה", InterfaceLanguage)})
             Select Case InterfaceLanguage
-                Case enuLanguages.Hebrew
+                Case cLanguage.Hebrew
                     Me.RightToLeft = RightToLeft.Yes
                     Call changeFontName("Arial", 1, Me)
-                Case enuLanguages.Arab
+                Case cLanguage.Arabic
                     Me.RightToLeft = RightToLeft.Yes
                     Call changeFontName("Sakkal majalla", 1, Me)
-                Case enuLanguages.English
+                Case cLanguage.English
                     Me.RightToLeft = RightToLeft.Yes
                     Call changeFontName("Arial", 1, Me)
             End Select
@@ -131,9 +131,9 @@ Public Class frmEditTableProperties
         ' A blank or all-space name fails. Only English and Hebrew show a message.
         If NewName.Trim = "" Then
             Select Case InterfaceLanguage
-                Case enuLanguages.English
+                Case cLanguage.English
                     MsgBox("No Name")
-                Case enuLanguages.Hebrew
+                Case cLanguage.Hebrew
                     MsgBox("אין שם")
             End Select
             Return False

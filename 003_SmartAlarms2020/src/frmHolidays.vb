@@ -115,15 +115,15 @@ Public Class frmHolidays
 
             ' Right-to-left languages move the calendar panel to the right side.
             Select Case InterfaceLanguage
-                Case Word_ID.Hebrew
+                Case cLanguage.Hebrew
                     Me.RightToLeft = Windows.Forms.RightToLeft.Yes
                     pnlLeft.Dock = DockStyle.Right
                     changeFontName("Arial", 1, Me)
-                Case Word_ID.Arabic
+                Case cLanguage.Arabic
                     Me.RightToLeft = Windows.Forms.RightToLeft.Yes
                     pnlLeft.Dock = DockStyle.Right
                     changeFontName("Sakkal majalla", 1, Me)
-                Case Word_ID.English
+                Case cLanguage.English
                     Me.RightToLeft = Windows.Forms.RightToLeft.No
                     pnlLeft.Dock = DockStyle.Left
                     changeFontName("Arial", 1, Me)
@@ -508,11 +508,11 @@ Public Class frmHolidays
         End Select
         If re Then
             Select Case pSettings.InterfaceLanguage
-                Case Word_ID.Hebrew
+                Case cLanguage.Hebrew
                     showMsg("החופשות עודכנו בהצלחה", pSettings.InterfaceLanguage, "עדכון חופשות")
-                Case Word_ID.English
+                Case cLanguage.English
                     showMsg("Holidays were successfully updated", pSettings.InterfaceLanguage, "Holidays update")
-                Case Word_ID.Arabic
+                Case cLanguage.Arabic
                     showMsg("تم تحديث العطل بنجاح", pSettings.InterfaceLanguage, "تحديث للعطلات")
             End Select
             ' Reloads the selected file from disk so the grid shows the downloaded data; this does
@@ -521,11 +521,11 @@ Public Class frmHolidays
 
         Else
             Select Case pSettings.InterfaceLanguage
-                Case Word_ID.Hebrew
+                Case cLanguage.Hebrew
                     showMsg("עדכון החופשות נכשל", pSettings.InterfaceLanguage, "עדכון חופשות")
-                Case Word_ID.English
+                Case cLanguage.English
                     showMsg("Holidays updated failed", pSettings.InterfaceLanguage, "Holidays update")
-                Case Word_ID.Arabic
+                Case cLanguage.Arabic
                     showMsg("فشل التحديث للعطلات", pSettings.InterfaceLanguage, "تحديث للعطلات")
             End Select
         End If

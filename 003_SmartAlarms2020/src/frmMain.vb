@@ -958,7 +958,7 @@ Public Class frmMain
             Beep()
             Exit Sub
         End If
-        If Selected_Device_Is_Enable() Then
+        If Selected_Device_Is_Enable Then
             Try
                 Dim fi As FileInfo
                 Dim FileName As String = MainMediaPath & pSettings.ManuelFileName
@@ -966,7 +966,7 @@ Public Class frmMain
                 If Not fi.Exists Then
                     showMsg(Trans.gTrans(Trans.הקובץ_אינו_קיים, conInterfaceLanguage) & vbCrLf & fi.Name, 0, "Play_Or_Stop_User_Alarm_Sub")
                     conAudioState = 0
-                ElseIf Selected_Device_Is_Enable() Then
+                ElseIf Selected_Device_Is_Enable Then
                     ' Volume comes from row 3 of the enabled audio sources, matching audio state
                     ' 3. The music and siren paths use rows 4 and 5 the same way.
                     bsp.Play_Playlist({fi.FullName}, CByte(dvAudioSourcesEnable(3)("Volume")), True)
@@ -991,7 +991,7 @@ Public Class frmMain
             Beep()
             Exit Sub
         End If
-        If Selected_Device_Is_Enable() Then
+        If Selected_Device_Is_Enable Then
             Try
                 Dim fi As FileInfo
                 Dim FileName As String = MainPath & "Alarms\" & pSettings.AlarmSoundFileName
@@ -1347,7 +1347,7 @@ Public Class frmMain
             MusicDir = pSettings.SelMusicDir
             If My.Computer.FileSystem.DirectoryExists(MusicDir) Then
                 With bsp
-                    If Selected_Device_Is_Enable() Then
+                    If Selected_Device_Is_Enable Then
                         .prMusicDir = MusicDir
                         ' The index is set to -1 so Play starts from the first file.
                         .prAudioFilesIndex = -1

@@ -21,9 +21,9 @@ Partial Public Class frmOptions
         uc1.BringToFront()
 
         Select Case frmMain.conInterfaceLanguage
-            Case eInterfaceLanguage.Hebrew, eInterfaceLanguage.Arabic
+            Case cLanguage.Hebrew, cLanguage.Arabic
                 RightToLeft = Windows.Forms.RightToLeft.Yes
-            Case eInterfaceLanguage.English
+            Case cLanguage.English
                 RightToLeft = Windows.Forms.RightToLeft.No
         End Select
 
@@ -36,7 +36,7 @@ Partial Public Class frmOptions
             ' Any other program kind leaves the radio buttons as the designer set them.
             Select Case value
                 Case "Alarm_Pub"
-                    pSettings.InterfaceLanguage = eInterfaceLanguage.English
+                    pSettings.InterfaceLanguage = cLanguage.English
                     rbnCleverSign.Visible = False
                     rbnSiren.Visible = False
                 Case "Alarm_IL"
@@ -62,7 +62,7 @@ Partial Public Class frmOptions
                 ' The siren check is paused while the test sound plays and is turned back on by
                 ' the stop path.
                 frmMain.tmrCheckSiren.Enabled = False
-                frmMain.conAudioState = eAudioState.ClockSelection
+                frmMain.conAudioState = AudioState_Editing
 
                 ' Val gives 0 for text that is not numeric. CByte throws above 255, and the Catch
                 ' shows that message.
@@ -72,7 +72,7 @@ Partial Public Class frmOptions
             Else
 
                 frmMain.tmrCheckSiren.Enabled = True
-                frmMain.conAudioState = eAudioState.None
+                frmMain.conAudioState = AudioState_Bell
                 bsp.CloseClip()
                 btnPlaySiren.Image = My.Resources.Z_Play
             End If
@@ -90,7 +90,7 @@ Partial Public Class frmOptions
 
     End Sub
 
-    Private MyInterfaceLanguage As Byte = eInterfaceLanguage.Hebrew
+    Private MyInterfaceLanguage As Byte = cLanguage.Hebrew
 
     Public WriteOnly Property conInterfaceLanguage As Byte 'set the interface language in this control and in UserControl1
         Set(value As Byte)
@@ -103,20 +103,20 @@ Partial Public Class frmOptions
                 MyInterfaceLanguage = value
 
                 Select Case MyInterfaceLanguage 'must be first
-                    Case eInterfaceLanguage.Hebrew, eInterfaceLanguage.Arabic
+                    Case cLanguage.Hebrew, cLanguage.Arabic
                         Me.RightToLeft = Windows.Forms.RightToLeft.Yes
                         pnlAbout.BackgroundImage = My.Resources.g_about_he
-                    Case eInterfaceLanguage.English
+                    Case cLanguage.English
                         Me.RightToLeft = Windows.Forms.RightToLeft.No
                         pnlAbout.BackgroundImage = My.Resources.g_about_en
                 End Select
 
                 Select Case MyInterfaceLanguage
-                    Case eInterfaceLanguage.Hebrew
+                    Case cLanguage.Hebrew
                         Call changeFontName("Arial", 1, Me)
-                    Case eInterfaceLanguage.Arabic
+                    Case cLanguage.Arabic
                         Call changeFontName("Sakkal majalla", 1, Me)
-                    Case eInterfaceLanguage.English 'English
+                    Case cLanguage.English 'English
                         Call changeFontName("Arial", 1, Me)
 
                 End Select
@@ -236,16 +236,16 @@ Partial Public Class frmOptions
         If AfterNew = False OrElse rbnEnglish.Checked = False Then Exit Sub
 
         ' frmMain is updated before this form, so both end up with the same language.
-        frmMain.conInterfaceLanguage = eInterfaceLanguage.English
-        conInterfaceLanguage = eInterfaceLanguage.English
+        frmMain.conInterfaceLanguage = cLanguage.English
+        conInterfaceLanguage = cLanguage.English
 
     End Sub
 
     Private Sub rbnHebrew_CheckedChanged(sender As Object, e As EventArgs) Handles rbnHebrew.CheckedChanged
 
         If AfterNew = False OrElse rbnHebrew.Checked = False Then Exit Sub
-        frmMain.conInterfaceLanguage = eInterfaceLanguage.Hebrew
-        conInterfaceLanguage = eInterfaceLanguage.Hebrew
+        frmMain.conInterfaceLanguage = cLanguage.Hebrew
+        conInterfaceLanguage = cLanguage.Hebrew
 
     End Sub
 
@@ -286,11 +286,11 @@ Partial Public Class frmOptions
         ' Setting Checked here raises CheckedChanged with AfterNew already True, which passes the
         ' same language back to frmMain.
         Select Case MyInterfaceLanguage
-            Case eInterfaceLanguage.Hebrew
+            Case cLanguage.Hebrew
                 rbnHebrew.Checked = True
-            Case eInterfaceLanguage.English
+            Case cLanguage.English
                 rbnEnglish.Checked = True
-            Case eInterfaceLanguage.Arabic
+            Case cLanguage.Arabic
 
                 rbnArabic.Checked = True
 

@@ -13,6 +13,12 @@ Module modAudioSources
     Public Const AS_ID = "ID"
     Public Const AudioSourcesFileName = "GeneralData\AudioSources.dat"
 
+    ''' <summary>Row indexes of dvAudioSourcesEnable: 3 the manual bell, 5 the siren.</summary>
+    Public Enum eAudioSource
+        ManuelBell = 3
+        Alarms = 5
+    End Enum
+
     Public Sub SaveAudioSourcesFile(ByVal FileName As String, ByVal DT As DataTable)
         SaveSimpleDataTable_Old(FileName, DT)
     End Sub

@@ -24,6 +24,18 @@ Module modMain
     Public Const AudioState_Siren As Byte = 5
     Public Const AudioState_Editing As Byte = 6
 
+    ''' <summary>The main state (frmMain.conState): edit, simulation, real time, emergency.</summary>
+    Public Enum States As Byte
+        Edit_State = 0
+        Simulation_State = 1
+        Real_Time_State = 2
+        Case_Expired = 3
+        StopSpeakerCycle = Edit_State
+        StartSpeakerCycle = Simulation_State
+        ActiveSpeaker = Real_Time_State
+        StartEmergencyCycle = Case_Expired
+    End Enum
+
     Public Const Licence_Stage_Free As Byte = 0
     Public Const Licence_Stage_Premium As Byte = 1
     Public Const Licence_Stage_Advance As Byte = 2

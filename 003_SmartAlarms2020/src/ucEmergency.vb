@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 
 Public Class ucEmergency
     Friend SelRowIndex As Short
-    Private myState As Byte = enMainState.ActiveSpeaker
+    Private myState As Byte = States.ActiveSpeaker
 
     Public Property prState() As Byte
         Get
@@ -11,35 +11,35 @@ Public Class ucEmergency
         Set(ByVal value As Byte)
             myState = value
             Select Case myState
-                Case enMainState.StartEmergencyCycle
+                Case States.StartEmergencyCycle
                     tsbPlay.Enabled = False
                     Me.Enabled = True
 
-                Case enMainState.StartSpeakerCycle, enMainState.ActiveSpeaker
+                Case States.StartSpeakerCycle, States.ActiveSpeaker
                     Me.Enabled = False
 
-                Case enMainState.StopSpeakerCycle
+                Case States.StopSpeakerCycle
                     Me.Enabled = True
                     tsbPlay.Enabled = False
             End Select
             Set_Colors(tsEmergency)
         End Set
     End Property
-    Private InterfaceLanguage As Byte = enInterfaceLanguage.Hebrew
+    Private InterfaceLanguage As Byte = cLanguage.Hebrew
     Public WriteOnly Property prInterfaceLanguage() As Byte
         Set(ByVal value As Byte)
             InterfaceLanguage = value
             setColumnsCaptions()
             Select Case pSettings.InterfaceLanguage
                 Case _
-                    enInterfaceLanguage.Hebrew
+                    cLanguage.Hebrew
                     Me.RightToLeft = Windows.Forms.RightToLeft.Yes
                     changeFontName("Arial", 1.0, Me)
-                Case enInterfaceLanguage.Arabic
+                Case cLanguage.Arabic
                     Me.RightToLeft = Windows.Forms.RightToLeft.Yes
                     changeFontName("Sakkal majalla", 1.0, Me)
 
-                Case enInterfaceLanguage.English
+                Case cLanguage.English
                     Me.RightToLeft = Windows.Forms.RightToLeft.No
                     changeFontName("Arial", 1.0, Me)
 
@@ -86,7 +86,7 @@ Public Class ucEmergency
         ' The new name uses the current row count. With 4 rows the new entry is "New_4".
         NewIndex = dtEmergencySounds.Rows.Count
 
-        Rnew = NewDataRowEvent(dtEmergencySounds, NewIndex)
+        Rnew = modEmergencySounds.NewDataRowEvent(dtEmergencySounds, NewIndex)
         Rnew("AlarmName") = "New_" & NewIndex.ToString
         dtEmergencySounds.Rows.Add(Rnew)
         ' Marks the new row as unchanged, so later AcceptChanges calls only commit the edit.
@@ -184,7 +184,7 @@ Public Class ucEmergency
         If prEditMode Then
             Exit Sub
         End If
-        If myState = enMainState.StartEmergencyCycle Then
+        If myState = States.StartEmergencyCycle Then
             PlayAlarm(selIndex)
         End If
 
@@ -193,7 +193,7 @@ Public Class ucEmergency
     Friend Sub PlayAlarm(ByVal selIndex As Short)
         ' Keeps the previous main state so the timer can restore it when playback ends.
         frmMain.LastFrmMainState = frmMain.conState
-        frmMain.conState = enMainState.StartEmergencyCycle
+        frmMain.conState = States.StartEmergencyCycle
 
         PlayPause = True
         LoopCounter = 0
@@ -212,7 +212,7 @@ Public Class ucEmergency
                     EditEvent_Sub(dvEmergencySounds.Item(SelRowIndex))
                 End If
             Case Else
-                If myState = enMainState.StartEmergencyCycle Then
+                If myState = States.StartEmergencyCycle Then
                     PlayAlarm(SelRowIndex)
                 End If
 
@@ -309,7 +309,7 @@ Public Class ucEmergency
                 End Try
 
             Else
-                frmMain.conAudioState = enAudioStates.asStop
+                frmMain.conAudioState = AudioState_Bell
                 StopPlay()
 
             End If
@@ -367,7 +367,7 @@ Public Class ucEmergency
             EventName = "Nothing"
         End Try
 
-        If InterfaceLanguage = enInterfaceLanguage.Hebrew Then
+        If InterfaceLanguage = cLanguage.Hebrew Then
             result = MsgBox("האירוע הנבחר ימחק!", MsgBoxStyle.YesNo + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, EventName)
 
         Else

@@ -404,7 +404,7 @@ Partial Public Class ucEvents
         Dim newTableName As String = InputBox("הקלד שם לטבלה החדשה", , "New_Table")
         If newTableName <> "" Then
             Dim newFilename As String = MainPath & "EventsTables\" & newTableName & ".Events"
-            dtEvents = CreateNewTable(newTableName)
+            dtEvents = modEvents.CreateNewTable(newTableName)
             Save_Events_Table(newFilename, dtEvents)
             prFileChanged = False
             RefreshBinding()

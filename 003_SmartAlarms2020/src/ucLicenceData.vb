@@ -108,7 +108,7 @@ Public Class ucLicenceData
 
         ' A clipboard failure is shown to the user and not rethrown.
         Try
-            With Clipboard
+            With My.Computer.Clipboard
                 .Clear()
                 .SetText(Texts)
             End With

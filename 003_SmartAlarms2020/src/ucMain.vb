@@ -587,7 +587,7 @@ Public Class ucMain
                         ' selected audio device must be enabled.
                         Dim newIndex As Boolean = Last_Event_index <> CurrentIndex
                         Dim newFile As Boolean = Last_FileName_Or_DirName <> FileName_Or_DirName
-                        Dim canChangeFile As Boolean = Not bsp.prBASS_ACTIVE = cBassPlayer.BASSStatus.BASS_ACTIVE_PLAYING
+                        Dim canChangeFile As Boolean = Not bsp.prBASS_ACTIVE = Un4seen.Bass.BASSActive.BASS_ACTIVE_PLAYING
                         canChangeFile = canChangeFile And bsp.prIsLoop
                         If (newFile Or canChangeFile Or newIndex) AndAlso Selected_Device_Is_Enable Then
                             ' The file and event are recorded before Play. If Play throws, the

@@ -34,13 +34,13 @@ Public Class ucTables
             ' Direction and font follow ModPro.pSettings.InterfaceLanguage rather than the value
             ' just assigned. Any other language leaves RightToLeft as it was.
             Select Case ModPro.pSettings.InterfaceLanguage
-                Case Trans.Language.Hebrew
+                Case cLanguage.Hebrew
                     RightToLeft = RightToLeft.Yes
                     changeFontName("Arial", 1, Me)
-                Case Trans.Language.Arabic
+                Case cLanguage.Arabic
                     RightToLeft = RightToLeft.Yes
                     changeFontName("Sakkal majalla", 1, Me)
-                Case Trans.Language.English
+                Case cLanguage.English
                     RightToLeft = RightToLeft.No
                     changeFontName("Arial", 1, Me)
             End Select
@@ -265,7 +265,7 @@ DoNothing:
         End If
 
         Dim EventsName As String = ""
-        dr = NewDataRowEvent(EventsName, ModPro.pSettings.sel_Calendar_Type)
+        dr = modTables.NewDataRowEvent(EventsName, ModPro.pSettings.sel_Calendar_Type)
         BindDataRowViewToForm(dr)
 
         With frmEditTableProperties
@@ -281,7 +281,7 @@ DoNothing:
                         Exit Sub
 
                     Case MsgBoxResult.No
-                        Dim dt As DataTable = CreateNewTable(EventsName)
+                        Dim dt As DataTable = modEvents.CreateNewTable(EventsName)
                         ' TableName is set from the edited row before saving, and the list is then
                         ' reloaded from the files on disk.
                         dt.TableName = ConvertRowToTableName(dr)
