@@ -1585,6 +1585,7 @@ Public Class frmMain
             ' candidates, and the last one is Read_Special_Code.
             ReDim Preserve ma(ma.Length)
             ma(ma.Length - 1) = Read_Special_Code()
+            ReDim ClientCode(ma.Length - 1)
 
             ' save ma to the root , for DBUser only
             Dim us As String
