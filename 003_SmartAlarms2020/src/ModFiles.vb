@@ -123,7 +123,7 @@ Public Module ModFiles
         Dim fileonly = f.Name
         Try
             If fileonly.Contains(" ") Then
-                ReplaceSpaceWith_ = DirName & "\" & fileonly.Replace(" ", "_")
+                ReplaceSpaceWith_ = DirName & "/" & fileonly.Replace(" ", "_")
                 My.Computer.FileSystem.RenameFile(FileName, fileonly.Replace(" ", "_"))
             End If
         Catch ex As Exception
@@ -719,9 +719,9 @@ L0:
     Sub CopyFileToSelectDir(Filename As String, Dir As String)
 
         Dim F As New FileInfo(Filename)
-        ' A trailing backslash is added so the target is Dir plus the file name whether or not Dir
+        ' A trailing slash is added so the target is Dir plus the file name whether or not Dir
         ' ended with one.
-        If Right(Dir, 1) <> "\" Then Dir = Dir & "\"
+        If Right(Dir, 1) <> "/" Then Dir = Dir & "/"
         ' Copying a file onto itself is skipped.
         If Filename <> Dir & F.Name Then
             If Not FileExist(Dir & F.Name) Then

@@ -172,7 +172,7 @@ Public Class frmDisplay
                         .SetTimeString()
 
                         ' MainPath is joined directly, so it must end with a path separator.
-                        .prIconFileName = MainPath + "Icons\" + DvEventsDaily.Item(Idx).Item("Icon_FN")
+                        .prIconFileName = MainPath + "Icons/" + DvEventsDaily.Item(Idx).Item("Icon_FN")
                     End If
                 End With
             Next I

@@ -8,7 +8,7 @@ Public Class frmEditEmergencySoundEvent
     Private Sub btnPlay_Click(sender As Object, e As EventArgs) Handles btnPlay.Click
         If PlayPause Then
             Try
-                Dim PlayFileName As String = MainPath & "Emergency Sounds\" & txtFileName.Text
+                Dim PlayFileName As String = MainPath & "Emergency Sounds/" & txtFileName.Text
                 If FileExist(PlayFileName) Then
                     ' CByte throws when the stored volume falls outside 0 to 255; the Catch below
                     ' shows that message.

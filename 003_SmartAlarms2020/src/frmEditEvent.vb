@@ -230,7 +230,7 @@ Public Class frmEditEvent
     Private Sub lblIconFilename_TextChanged(sender As Object, e As EventArgs) Handles lblIconFilename.TextChanged
         ' The label holds only a file name inside the Icons folder. If no file is found, the
         ' picture is cleared. Image.FromFile keeps the file open while the image is in use.
-        Dim f As New IO.FileInfo(MainPath & "Icons\" & lblIconFilename.Text)
+        Dim f As New IO.FileInfo(MainPath & "Icons/" & lblIconFilename.Text)
         If f.Exists Then
             pctIcon.Image = Image.FromFile(f.FullName)
         Else
@@ -241,7 +241,7 @@ Public Class frmEditEvent
     Private Sub SelectIconFile()
         Dim openFileDialog1 As New OpenFileDialog()
 
-        openFileDialog1.InitialDirectory = MainPath & "Icons\"
+        openFileDialog1.InitialDirectory = MainPath & "Icons/"
         openFileDialog1.Multiselect = False
         openFileDialog1.Filter = "Images Files(*.JPG;*.PNG)|*.JPG;*.PNG"
 

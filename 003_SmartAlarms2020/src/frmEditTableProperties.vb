@@ -158,8 +158,8 @@ Public Class frmEditTableProperties
         ' From here the paths use the trimmed name.
         NewName = NewName.Trim
 
-        NewFullPath = MainPath & "EventsTables\" & NewName & ".Events"
-        OldFullPath = MainPath & "EventsTables\" & OldName & ".Events"
+        NewFullPath = MainPath & "EventsTables/" & NewName & ".Events"
+        OldFullPath = MainPath & "EventsTables/" & OldName & ".Events"
         ' An existing target is deleted only after a Yes. A No returns False, and the dialog stays
         ' open.
         If FileExist(NewFullPath) Then

@@ -153,7 +153,7 @@ Public Class frmHolidays
 
     End Sub
     Private Sub RefreshTableList()
-        Dim List() As IO.FileInfo = getTableList(MainPath & "Holidays\")
+        Dim List() As IO.FileInfo = getTableList(MainPath & "Holidays/")
         cmbTables.Items.Clear()
         For indx As Short = 0 To List.Length - 1
             ' Names containing these two markers are left out, and so are empty files; the
@@ -306,7 +306,7 @@ Public Class frmHolidays
             BoxMsg = "Nothing"
         End Try
 
-        If MsgBox(SelectValue("החופשה הנבחרת תמחק!", InterfaceLanguage), MsgBoxStyle.YesNo + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, BoxMsg) = MsgBoxResult.Yes Then
+        If MsgBox(cDictionary.SelectValue("החופשה הנבחרת תמחק!", InterfaceLanguage), MsgBoxStyle.YesNo + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, BoxMsg) = MsgBoxResult.Yes Then
             dvHolidaysNew.Item(HolidaysIndex).Delete()
             dtHolidaysNew.AcceptChanges()
             ' Unlike Delete All, a single delete writes the file at once.
@@ -318,7 +318,7 @@ Public Class frmHolidays
     End Sub
 
     Private Sub tsbDeleteAll_Click(sender As Object, e As EventArgs) Handles tsbDeleteAll.Click
-        If MsgBox(SelectValue("כל החופשות ימחקו!", InterfaceLanguage), MsgBoxStyle.YesNo + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "") = MsgBoxResult.Yes Then
+        If MsgBox(cDictionary.SelectValue("כל החופשות ימחקו!", InterfaceLanguage), MsgBoxStyle.YesNo + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, "") = MsgBoxResult.Yes Then
             ' Goes backwards because each Delete shrinks the view and shifts the later indexes.
             For i As Short = dvHolidaysNew.Count - 1 To 0 Step -1
                 dvHolidaysNew.Item(i).Delete()
@@ -346,7 +346,7 @@ Public Class frmHolidays
             ' A file picked elsewhere is copied into the Holidays folder so it appears in the
             ' list, which only reads that folder.
             If FInfo.DirectoryName <> MainPath & "Holidays" Then
-                FileCopy(OpenFileDialog1.FileName, MainPath & "Holidays\" & FInfo.Name)
+                FileCopy(OpenFileDialog1.FileName, MainPath & "Holidays/" & FInfo.Name)
             End If
             OpenHolidaysNewTable(OpenFileDialog1.FileName)
             RefreshBinding()
@@ -413,7 +413,7 @@ Public Class frmHolidays
         NewFileName = cmbTables.Text & ".hol"
         ' Set first because the path below is built from conFileName.
         conFileName = NewFileName
-        Dim tmp As String = MainPath & "Holidays\" & conFileName
+        Dim tmp As String = MainPath & "Holidays/" & conFileName
         FInfo = New IO.FileInfo(tmp)
 
         OpenHolidaysNewTable(tmp)
@@ -468,10 +468,10 @@ Public Class frmHolidays
             BoxMsg = "Nothing"
         End Try
 
-        If MsgBox(SelectValue("הקובץ הנבחר ימחק!", InterfaceLanguage), MsgBoxStyle.YesNo + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, BoxMsg) = MsgBoxResult.Yes Then
+        If MsgBox(cDictionary.SelectValue("הקובץ הנבחר ימחק!", InterfaceLanguage), MsgBoxStyle.YesNo + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading, BoxMsg) = MsgBoxResult.Yes Then
             ' Deletes the file of the current holiday table, then selects the previous entry,
             ' which loads that file.
-            FileIO.FileSystem.DeleteFile(MainPath & "Holidays\" & conFileName)
+            FileIO.FileSystem.DeleteFile(MainPath & "Holidays/" & conFileName)
             Dim tmp As Short = cmbTables.SelectedIndex
             RefreshTableList()
             If tmp > 0 Then
@@ -542,7 +542,7 @@ Public Class frmHolidays
         End Select
         ' The server copy is a .txt under the web name and is stored as a .hol under the local
         ' name, replacing the local file.
-        Return DownloadFile_To(WebPath & WebFilename & ".txt", MainPath & "Holidays\" & LocalFilename & ".hol", False, 10000)
+        Return DownloadFile_To(WebPath & WebFilename & ".txt", MainPath & "Holidays/" & LocalFilename & ".hol", False, 10000)
 
     End Function
 
@@ -551,7 +551,7 @@ Public Class frmHolidays
         Try
             ' This reverses the mapping of UpdateHolidayFile. CopyFile does not overwrite by
             ' default, so an existing .txt makes this return False.
-            My.Computer.FileSystem.CopyFile(MainPath & "Holidays\" & LocalFilename & ".hol", MainPath & "Holidays\" & WebFilename & ".txt")
+            My.Computer.FileSystem.CopyFile(MainPath & "Holidays/" & LocalFilename & ".hol", MainPath & "Holidays/" & WebFilename & ".txt")
             re = True
         Catch ex As Exception
             re = False

@@ -472,7 +472,7 @@ Public Class frmMain
             SaveSimpleDataTable(MainPath + "Emergency Sounds\EmergencySounds.txt", dtEmergencySounds)
         End If
         dvEmergencySounds = dtEmergencySounds.DefaultView
-        Dim HolidaysFile As String = MainPath + "Holidays\" + pSettings.HolidaysFilename
+        Dim HolidaysFile As String = MainPath + "Holidays/" + pSettings.HolidaysFilename
         If FileExist(HolidaysFile) Then
             modHolidaysNew.OpenHolidaysNewTable(HolidaysFile)
         Else
@@ -593,19 +593,19 @@ Public Class frmMain
         ' Reading Handle forces the window handle to be created here. The player receives it as a
         ' 32-bit value.
         bsp.prWinInt = Me.Handle.ToInt32
-        MainPath = My.Application.Info.DirectoryPath + "\"
+        MainPath = My.Application.Info.DirectoryPath + "/"
         pSettings.LoadSettingFromFile(MainPath + "Setting.txt")
         ucMain1.SC1.SplitterDistance = pSettings.SplitterDistance
         ucMain1.Refresh()
         selWs = New SmartBellWs1.WSSoapClient
-        MainMediaPath = MainPath + "Media\"
+        MainMediaPath = MainPath + "Media/"
         di = New DirectoryInfo(MainMediaPath)
         ' Without the Media folder the program ends at once.
         If Not di.Exists Then
             MsgBox(MainMediaPath + " don't exist")
             End
         End If
-        di = New DirectoryInfo(MainPath + "Icons\")
+        di = New DirectoryInfo(MainPath + "Icons/")
         If Not di.Exists Then
             di.Create()
         End If
@@ -994,7 +994,7 @@ Public Class frmMain
         If Selected_Device_Is_Enable Then
             Try
                 Dim fi As FileInfo
-                Dim FileName As String = MainPath & "Alarms\" & pSettings.AlarmSoundFileName
+                Dim FileName As String = MainPath & "Alarms/" & pSettings.AlarmSoundFileName
                 fi = New FileInfo(FileName)
                 If Not fi.Exists Then
                     showMsg(Trans.gTrans(Trans.הקובץ_אינו_קיים, conInterfaceLanguage) & vbCrLf & fi.Name, 0, "Play_Or_Stop_Siren_Sub")

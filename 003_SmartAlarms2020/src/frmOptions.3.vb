@@ -66,7 +66,7 @@ Partial Public Class frmOptions
 
                 ' Val gives 0 for text that is not numeric. CByte throws above 255, and the Catch
                 ' shows that message.
-                bsp.Play_Playlist({MainPath & "Alarms\" & pSettings.AlarmSoundFileName}, CByte(Val(dvAudioSourcesEnable(eAudioSource.Alarms)("Volume"))), False)
+                bsp.Play_Playlist({MainPath & "Alarms/" & pSettings.AlarmSoundFileName}, CByte(Val(dvAudioSourcesEnable(eAudioSource.Alarms)("Volume"))), False)
                 btnPlaySiren.Image = My.Resources.Z_Pause
 
             Else

@@ -92,7 +92,7 @@ Partial Public Class frmOptions
             Case btnSelectManuelAlarmFile.Name
                 OpenFileDialog1.InitialDirectory = MainMediaPath
             Case btnAlarmSound.Name
-                OpenFileDialog1.InitialDirectory = MainPath & "Alarms\".Replace("\", "")
+                OpenFileDialog1.InitialDirectory = MainPath & "Alarms/".Replace("\", "")
         End Select
 
         OpenFileDialog1.Multiselect = False

@@ -660,7 +660,7 @@ Module modEvents
 	Public Function EventTableAlramAboutChange(ByVal TableChanged As Boolean, ByVal FileName As String, ByVal Dt As DataTable) As MsgBoxResult
 		EventTableAlramAboutChange = MsgBoxResult.Ok
 		If TableChanged Then
-			Dim ret = MsgBox(FileName.Replace(MainPath & "EventsTables\", "") & vbCrLf & cDictionary.SelectValue("האם ברצונך לשמור את קובץ האירועים?", pSettings.InterfaceLanguage),
+			Dim ret = MsgBox(FileName.Replace(MainPath & "EventsTables/", "") & vbCrLf & cDictionary.SelectValue("האם ברצונך לשמור את קובץ האירועים?", pSettings.InterfaceLanguage),
 				MsgBoxStyle.YesNo + MsgBoxStyle.MsgBoxRight + MsgBoxStyle.MsgBoxRtlReading)
 			If ret = MsgBoxResult.Yes Then
 				Try
@@ -728,14 +728,14 @@ Module modEvents
 
 	Public Function ImportFile(ByRef IsOK As Boolean) As String
 		Dim ofdialog As New OpenFileDialog With {
-			.InitialDirectory = MainPath & "Media\",
+			.InitialDirectory = MainPath & "Media/",
 			.Multiselect = False,
 			.Filter = "Audio Files(*.MP3;*.SND;*.WAV;*.WMA;*.WMV)|*.MP3;*.SND;*.WAV;*.WMA;*.WMV"
 		}
 
 		If ofdialog.ShowDialog = DialogResult.OK Then
 			Dim fi As New IO.FileInfo(ofdialog.FileName)
-			If Not fi.DirectoryName & "\" = ofdialog.InitialDirectory Then
+			If Not fi.DirectoryName & "/" = ofdialog.InitialDirectory Then
 				Dim Temp = MsgBox(cDictionary.SelectValue("הקובץ הנבחר הוא מספריה אחרת. העתק לספריית המדיה?", pSettings.InterfaceLanguage), MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.MsgBoxRtlReading)
 				If Not Temp = MsgBoxResult.Yes Then
 					IsOK = False
@@ -762,7 +762,7 @@ Module modEvents
 		}
 		If ofdialog.ShowDialog = DialogResult.OK Then
 			Dim di As New IO.DirectoryInfo(ofdialog.SelectedPath)
-			If Not di.FullName.Contains(MainPath & "Media\") Then
+			If Not di.FullName.Contains(MainPath & "Media/") Then
 				Dim Temp = MsgBox("Copy Folder?", MsgBoxStyle.YesNoCancel, di.Name)
 				If Not Temp = MsgBoxResult.Yes Then
 					IsOK = False
@@ -771,7 +771,7 @@ Module modEvents
 				Try
 					' copy selected folder to Media folder and return folder name
 					Dim selPath As String = di.FullName
-					Dim MediaPath As String = MainPath & "Media\"
+					Dim MediaPath As String = MainPath & "Media/"
 					Dim newdi As New IO.DirectoryInfo(MediaPath & di.Name)
 					If Not newdi.Exists Then
 						IO.Directory.CreateDirectory(newdi.FullName)

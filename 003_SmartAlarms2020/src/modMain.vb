@@ -6,9 +6,9 @@ Module modMain
     ''' <summary>  ***  מחלקת השמעת השירים ***    </summary>
     Public bsp As cBassPlayer
     Public Const FileNameLastRestart As String = "LastRestart.txt"
-    Public Const DirNameGeneralData As String = "GeneralData\"
-    Public Const DirNameMedia As String = "Media\"
-    Public Const DirNameIcons As String = "Icons\"
+    Public Const DirNameGeneralData As String = "GeneralData/"
+    Public Const DirNameMedia As String = "Media/"
+    Public Const DirNameIcons As String = "Icons/"
 
     Public Const Type_Hebrew = "Hebrew"
     Public Const Type_Civil = "Civil"

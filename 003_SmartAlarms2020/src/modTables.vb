@@ -5,7 +5,7 @@ Imports CSS
 Module modTables
     Public DtEventsTables As DataTable
     Public DvEventsTables As DataView
-    Public Const PathEventsTables = "EventsTables\"
+    Public Const PathEventsTables = "EventsTables/"
     Public Const Et_name = "Name" 'ShortString
     Public Const Et_DayStart = "DayStart" 'string
     Public Const Et_DayEnd = "DayEnd" 'string

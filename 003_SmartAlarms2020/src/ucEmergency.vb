@@ -276,7 +276,7 @@ Public Class ucEmergency
 
 
             ' Reads the second grid column by position, so the file name must stay in that column.
-            FileName = MainPath + "Emergency Sounds\" + dgEmergency.Item(1, SelIndex).Value
+            FileName = MainPath + "Emergency Sounds/" + dgEmergency.Item(1, SelIndex).Value
 
             ' The repeat count is re-read from the grid on every play, so it follows the selected
             ' row.

@@ -348,7 +348,7 @@ Partial Public Class ucEvents
         Try
             ' Strips the folder and extension for the title; for example, MainPath &
             ' "EventsTables\Week.Events" shows as "Week".
-            Dim ShortConst As String = myFilename.Replace(MainPath & "EventsTables\", "").Replace(".Events", "")
+            Dim ShortConst As String = myFilename.Replace(MainPath & "EventsTables/", "").Replace(".Events", "")
             lblTitle.Text = gTrans(רשימת_כל_האירועים, InterfaceLanguage) & " - " & ShortConst
             ' The whole toolbar works only when conState is 0. The default of 2 keeps it disabled
             ' until the owner sets the state.
@@ -403,7 +403,7 @@ Partial Public Class ucEvents
         EventTableAlramAboutChange(prFileChanged, prFileName, dtEvents)
         Dim newTableName As String = InputBox("הקלד שם לטבלה החדשה", , "New_Table")
         If newTableName <> "" Then
-            Dim newFilename As String = MainPath & "EventsTables\" & newTableName & ".Events"
+            Dim newFilename As String = MainPath & "EventsTables/" & newTableName & ".Events"
             dtEvents = modEvents.CreateNewTable(newTableName)
             Save_Events_Table(newFilename, dtEvents)
             prFileChanged = False

@@ -419,7 +419,7 @@ Public Class ucMain
                 Else
                     ucAllTables1.conSelRowIndex = indx
                     Dim SelFileName As String = DvEventsTables(indx)("Name")
-                    SelFileName = MainPath & "EventsTables\" & SelFileName & ".Events"
+                    SelFileName = MainPath & "EventsTables/" & SelFileName & ".Events"
                     Table_Changed_Sub(SelFileName) 'אם משנים טבלה, יש לרענן נתונים
                 End If
         End Select
@@ -603,12 +603,12 @@ Public Class ucMain
                                         bsp.prAudioFilesIndex = -1
                                     End If
                                     ' An alarm is played as a one-file playlist.
-                                    bsp.prPlayListFiles = New String() {MainPath & "Media\" & FileName_Or_DirName}
+                                    bsp.prPlayListFiles = New String() {MainPath & "Media/" & FileName_Or_DirName}
                                     bsp.Play()
                                 Case 1 'music
                                     Dim simpl As String = ""
                                     simpl = FileName_Or_DirName
-                                    bsp.prMusicDir = MainPath & "Media\" & simpl
+                                    bsp.prMusicDir = MainPath & "Media/" & simpl
                                     bsp.Play()
                             End Select
                         End If

@@ -43,13 +43,13 @@ Public Class ucSubEvent
             Case False
                 filterStrings = {"*.MP3", "*.SND", "*.WAV", "*.WMA", "*.WMV"}
                 ' Only names are listed. Every other method rebuilds the path as MainPath &
-                ' "Media\" & name.
-                For Each f In My.Computer.FileSystem.GetFiles(MainPath & "Media\", FileIO.SearchOption.SearchTopLevelOnly, filterStrings)
+                ' "Media/" & name.
+                For Each f In My.Computer.FileSystem.GetFiles(MainPath & "Media/", FileIO.SearchOption.SearchTopLevelOnly, filterStrings)
                     info = New IO.FileInfo(f)
                     cmbFileName.Items.Add(info.Name)
                 Next
             Case True
-                For Each d In My.Computer.FileSystem.GetDirectories(MainPath & "Media\")
+                For Each d In My.Computer.FileSystem.GetDirectories(MainPath & "Media/")
                     Dim direc As New IO.DirectoryInfo(d)
                     cmbFileName.Items.Add(direc.Name)
                 Next
@@ -142,7 +142,7 @@ Public Class ucSubEvent
                 ' PlayPause True means idle, so the button starts playback. Otherwise it stops.
                 If PlayPause Then
                     Try
-                        data(0) = MainPath & "Media\" & cmbFileName.Text
+                        data(0) = MainPath & "Media/" & cmbFileName.Text
                         vol = tbVolume.Value
                         ' Without auto duration the file loops until stopped.
                         bsp.prIsLoop = Not chkAutoDuration.Checked
@@ -161,7 +161,7 @@ Public Class ucSubEvent
                 If PlayPause Then
                     Try
                         Dim str2 As String = ""
-                        str2 = MainPath & "Media\" & cmbFileName.Text
+                        str2 = MainPath & "Media/" & cmbFileName.Text
                         ' If the folder does not exist, nothing plays and the button stays in Play
                         ' state.
                         If My.Computer.FileSystem.DirectoryExists(str2) Then
@@ -255,7 +255,7 @@ Public Class ucSubEvent
         Dim duration As Single
         Dim d As Integer
         Try
-            info = New IO.FileInfo(MainPath & "Media\" & cmbFileName.Text)
+            info = New IO.FileInfo(MainPath & "Media/" & cmbFileName.Text)
             With info
                 If .Exists Then
                     ' A measured length over 7200 makes the Value assignment throw, and it is

@@ -234,7 +234,7 @@ DoNothing:
         ' the first row was removed. With one table or none left, it is not changed.
         If MsgBox(Trans.gTrans(Trans.הטבלה_הנבחרת_תמחק, InterfaceLanguage) & "!", cDictionary.MsgBoxStyle_Fun(MsgBoxStyle.YesNo, InterfaceLanguage), DvEventsTables(SelRowIndex)("Name")) = MsgBoxResult.Yes Then
             Try
-                Kill(MainPath + "EventsTables\" + DvEventsTables(SelRowIndex)("Name") + ".Events")
+                Kill(MainPath + "EventsTables/" + DvEventsTables(SelRowIndex)("Name") + ".Events")
                 RefreshDtEventsTables(Hyear)
                 RefreshBinding()
                 If DvEventsTables.Count > 1 Then
@@ -286,7 +286,7 @@ DoNothing:
                         ' reloaded from the files on disk.
                         dt.TableName = ConvertRowToTableName(dr)
 
-                        frmMain.ucMain1.ucEvents1.Save_Events_Table(MainPath & "EventsTables\" & EventsName & ".Events", dt)
+                        frmMain.ucMain1.ucEvents1.Save_Events_Table(MainPath & "EventsTables/" & EventsName & ".Events", dt)
 
                     Case MsgBoxResult.Yes
                         Dim Selected_table As String = SelectEventsFile()
@@ -301,8 +301,8 @@ DoNothing:
                             Exit Sub
                         End If
                         Try
-                            Dim FileName As String = MainPath & "EventsTables\" & EventsName & ".Events"
-                            FileCopy(MainPath & "EventsTables\" & Selected_table, FileName)
+                            Dim FileName As String = MainPath & "EventsTables/" & EventsName & ".Events"
+                            FileCopy(MainPath & "EventsTables/" & Selected_table, FileName)
                             Dim dt As DataTable = Open_Events_Table(FileName)
                             ' The copy keeps the source's events but takes the new table's
                             ' properties through TableName.
@@ -333,7 +333,7 @@ DoNothing:
         ' The Hebrew year is taken once at load, and every later reload uses it.
         Hyear = CivilDateToHebrew_Date(frmMain.ucMain1.conCivilDate, frmMain.conLocation.nTimeZone).Year
         ' The folder must exist before any reload, copy or delete in it.
-        If Not Directory.Exists(MainPath & "EventsTables\") Then Directory.CreateDirectory(MainPath & "EventsTables\")
+        If Not Directory.Exists(MainPath & "EventsTables/") Then Directory.CreateDirectory(MainPath & "EventsTables/")
         RefreshBinding()
         ' Selecting needs bound rows, so FindTable runs after RefreshBinding, and UpdateTitle runs
         ' after both.
@@ -363,13 +363,13 @@ DoNothing:
 
                 fi = New FileInfo(ofdi.FileName)
                 ' The imported file keeps its own file name inside EventsTables.
-                FileCopy(ofdi.FileName, MainPath & "EventsTables\" + fi.Name)
+                FileCopy(ofdi.FileName, MainPath & "EventsTables/" + fi.Name)
                 RefreshDtEventsTables(Hyear)
                 RefreshBinding()
                 ' Replace removes every occurrence of the extension text, so "Week.Events" gives
                 ' "Week".
                 conSelRowIndex = FindRowIndex(fi.Name.Replace(fi.Extension, ""))
-                frmMain.ucMain1.ucEvents1.prFileName = MainPath & "EventsTables\" + fi.Name
+                frmMain.ucMain1.ucEvents1.prFileName = MainPath & "EventsTables/" + fi.Name
             Catch ex As Exception
                 Dim EX1 As Exception = ex
                 MsgBox(EX1.Message)
@@ -415,7 +415,7 @@ DoNothing:
 
             If .IsOkExit Then
                 Call BindDataRowView_From_Form(DvEventsTables(SelRowIndex))
-                Dim FileName As String = MainPath & "EventsTables\" & .txtName.Text & ".Events"
+                Dim FileName As String = MainPath & "EventsTables/" & .txtName.Text & ".Events"
                 dtEvents.TableName = ConvertRowToTableName(DvEventsTables(SelRowIndex))
                 Call frmMain.ucMain1.ucEvents1.Save_Events_Table(FileName, dtEvents)
 
@@ -441,7 +441,7 @@ DoNothing:
                 dgTables.CurrentCell = Nothing
             Else
                 Dim FileName As String = CStr(DvEventsTables(SelRowIndex)("Name"))
-                RaiseEvent Table_Changed(MainPath & "EventsTables\" & FileName & ".Events")
+                RaiseEvent Table_Changed(MainPath & "EventsTables/" & FileName & ".Events")
                 SignRow(SelRowIndex)
                 UpdateTitle()
             End If
