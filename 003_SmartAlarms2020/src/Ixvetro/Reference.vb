@@ -11,7 +11,7 @@ Namespace Ixvetro
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
      System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
-     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://alerts-service.example/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://bellservice.example/")>  _
     Public Class UploadFileRequestBody
         
         ''' <summary>
@@ -49,7 +49,7 @@ Namespace Ixvetro
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
      System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
-     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://alerts-service.example/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://bellservice.example/")>  _
     Public Class ReadTextFileRequestBody
         
         <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
@@ -76,7 +76,7 @@ Namespace Ixvetro
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
      System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
-     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://alerts-service.example/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://bellservice.example/")>  _
     Public Class Get_Clients_Details_By_MacAddressRequestBody
         
         <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
@@ -99,7 +99,7 @@ Namespace Ixvetro
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
      System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced),  _
-     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://alerts-service.example/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://bellservice.example/")>  _
     Public Class GetFileListInDirRequestBody
         
         <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _

@@ -8,7 +8,7 @@ Namespace Ixvetro
  System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
 Public Class GetCurrentTimeUtcRequest
     
-    <System.ServiceModel.MessageBodyMemberAttribute(Name:="GetCurrentTimeUtc", [Namespace]:="http://timeservice.example/", Order:=0)>  _
+    <System.ServiceModel.MessageBodyMemberAttribute(Name:="GetCurrentTimeUtc", [Namespace]:="http://bellservice.example/", Order:=0)>  _
     Public Body As GetCurrentTimeUtcRequestBody
     
     Public Sub New()
@@ -23,7 +23,7 @@ End Class
 
 <System.Diagnostics.DebuggerStepThroughAttribute(),  _
  System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
- System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://timeservice.example/")>  _
+ System.Runtime.Serialization.DataContractAttribute([Namespace]:="http://bellservice.example/")>  _
 Public Class GetCurrentTimeUtcRequestBody
     
     ''' <summary>
@@ -52,7 +52,7 @@ Public Class GetCurrentTimeUtcResponse
     ''' The response body element is GetCurrentTimeUtcResponse, in the same namespace as the
     ''' request.
     ''' </summary>
-    <System.ServiceModel.MessageBodyMemberAttribute(Name:="GetCurrentTimeUtcResponse", [Namespace]:="http://timeservice.example/", Order:=0)>  _
+    <System.ServiceModel.MessageBodyMemberAttribute(Name:="GetCurrentTimeUtcResponse", [Namespace]:="http://bellservice.example/", Order:=0)>  _
     Public Body As GetCurrentTimeUtcResponseBody
     
     Public Sub New()

@@ -6,7 +6,7 @@ Namespace SmartBellWs1
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://school-bells.example/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://bellservice.example/")>  _
     Public Class GetFileListInPathWS1RequestBody
         
         ''' <summary>
@@ -44,7 +44,7 @@ Namespace SmartBellWs1
     
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://school-bells.example/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://bellservice.example/")>  _
     Public Class Read_Process_StageRequestBody
         
         <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
@@ -85,7 +85,7 @@ Namespace SmartBellWs1
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
-     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://school-bells.example/")>  _
+     System.Runtime.Serialization.DataContractAttribute(Namespace:="http://bellservice.example/")>  _
     Public Class GetFoldersListInPathWS1RequestBody
         
         <System.Runtime.Serialization.DataMemberAttribute(EmitDefaultValue:=false, Order:=0)>  _
