@@ -7,6 +7,7 @@ Public Module ModAstroFunction
     Private Const rad As Double = 57.29577951308238 '180/PI
 
     Private Const MonthdaysNum As Double = 29.53059413580247
+    Private Const Const_Second_to_day As Double = 1 / 86400
 
     Public Const Star_Sun As String = "Sun"
     Public Const Star_Moon As String = "Moon"

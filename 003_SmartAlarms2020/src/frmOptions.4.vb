@@ -2,6 +2,11 @@ Imports System.IO
 
 Partial Public Class frmOptions
     Inherits System.Windows.Forms.Form
+    ' The last feedback text and address sent, so that the same letter is not sent twice.
+    Private preFeedback As String = ""
+    Private preMail As String = ""
+    ' The product's website, opened by a right click on the licence title.
+    Private URL As String = "https://www.alarms-product.example/"
 
 
     ''' <summary>
