@@ -1233,6 +1233,7 @@ Public Class frmMain
                         If Debug = False Then
                             Try
                                 Dim aaa = $"https://alerts.example/oref/{ "State_All"}.txt"
+                                If conCheckWebState = "Test" Then aaa = pSettings.AlarmTestAddress
 
                                 ' Only one download runs at a time. A tick that finds the previous
                                 ' download still busy marks the connection as lost. The result
