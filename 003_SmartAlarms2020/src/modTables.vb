@@ -95,7 +95,7 @@ Module modTables
         Try
             ' GetFiles runs before the old table is cleared, so a missing folder leaves the
             ' previous table untouched.
-            Dim FilesEvents = IO.Directory.GetFiles(MainPath & PathEventsTables, "*.events")
+            Dim FilesEvents = IO.Directory.GetFiles(MainPath & PathEventsTables, "*.Events")
             DtEventsTables?.Clear()
             DtEventsTables = CreateNewTable("EventsTables")
 

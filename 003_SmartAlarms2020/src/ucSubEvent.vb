@@ -41,7 +41,7 @@ Public Class ucSubEvent
 
         Select Case myIsFolder
             Case False
-                filterStrings = {"*.MP3", "*.SND", "*.WAV", "*.WMA", "*.WMV"}
+                filterStrings = {"*.MP3", "*.SND", "*.WAV", "*.WMA", "*.WMV", "*.mp3", "*.snd", "*.wav", "*.wma", "*.wmv"}
                 ' Only names are listed. Every other method rebuilds the path as MainPath &
                 ' "Media/" & name.
                 For Each f In My.Computer.FileSystem.GetFiles(MainPath & "Media/", FileIO.SearchOption.SearchTopLevelOnly, filterStrings)
