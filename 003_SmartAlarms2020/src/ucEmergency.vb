@@ -126,6 +126,8 @@ Public Class ucEmergency
     Public Sub RefreshBinding()
         dvEmergencySounds.Sort = "AlarmName"
 
+        ' Mono rebinds a grid when its handle is made, dropping the column setup below, so it is made first.
+        Dim h As IntPtr = dgEmergency.Handle
         dgEmergency.DataSource = dvEmergencySounds
 
         ' The bound table must have an ID column, or this line throws.

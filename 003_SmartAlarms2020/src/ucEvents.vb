@@ -235,6 +235,8 @@ Partial Public Class ucEvents
             Next
 
             With dgEvents
+                ' Mono rebinds a grid when its handle is made, dropping the column setup below, so it is made first.
+                Dim h As IntPtr = .Handle
                 .DataSource = DvEvents
                 For i0 As Int16 = 0 To .Columns.Count - 1
                     .Columns(i0).Visible = ColumnsToView.Contains(.Columns(i0).Name)

@@ -117,6 +117,8 @@ Public Class ucTables
     Public Sub RefreshBinding()
         If DtEventsTables Is Nothing Then Exit Sub
         Try
+            ' Mono rebinds a grid when its handle is made, dropping the column setup below, so it is made first.
+            Dim h As IntPtr = dgTables.Handle
             dgTables.DataSource = DvEventsTables
 
             dgTables.ScrollBars = ScrollBars.Both
