@@ -17,10 +17,6 @@
 Option Strict On
 Option Explicit On
 
-Imports System.IO
-Imports System.Net
-Imports System.Text
-Imports System.Xml
 Imports Mono.Unix
 Imports Mono.Unix.Native
 

@@ -1,4 +1,3 @@
-Imports System.Windows.Forms
 
 ''' <summary>
 ''' The interface language, English 0, Hebrew 1, Arabic 2 (cLanguage), through the dictionary and

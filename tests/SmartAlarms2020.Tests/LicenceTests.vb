@@ -1,4 +1,3 @@
-Imports System.Reflection
 
 ' Issue 6: the licence check against the bell service's stand-in (started by tests/run), the status
 ' the program gives a client record, the feedback mail and the grace counter kept in the registry.

@@ -1,5 +1,3 @@
-Imports System.Net
-Imports System.Reflection
 
 ' Issue 8: the alerts answer handled by frmMain.webClientSiren_SUB, which turns the siren (audio
 ' state 5) on and off.

@@ -1,4 +1,3 @@
-Imports System.Windows.Forms
 Imports Un4seen.Bass
 
 ' Playback through the module-level player bsp, called as frmMain, ucMain, ucSubEvent and

@@ -1,4 +1,3 @@
-Imports System.Windows.Forms
 
 ' Issue 10: the start. The main window is loaded as the program's start loads it (the default
 ' instance of My.Forms), against the copy of the data folder that the build puts beside the exe.
