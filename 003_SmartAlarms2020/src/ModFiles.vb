@@ -780,10 +780,11 @@ L0:
 
         While True
             Try
-                ' FileMode.Create truncates an existing file. WriteLine adds a final line break,
-                ' which readers see as an empty last line.
+                ' FileMode.Create truncates an existing file. WriteLine adds a final CrLf, as on
+                ' Windows, which readers see as an empty last line.
                 Dim Fs As New FileStream(FileName, FileMode.Create, FileAccess.Write)
                 Dim Sw As New StreamWriter(Fs)
+                Sw.NewLine = vbCrLf
                 Sw.WriteLine(Str)
                 Sw.Close()
                 Fs.Close()

@@ -1482,6 +1482,7 @@ Public Class frmMain
     End Sub
 
     Private Sub tsbShowCal_Click_Sub(tsbShowCal_Checked As Boolean)
+        tsbShowCal.Checked = tsbShowCal_Checked
         ucMain1.pnlCalendar.Visible = tsbShowCal_Checked
         ucMain1.lblCalendarTitle.Visible = tsbShowCal_Checked
         If tsbShowCal_Checked Then
@@ -1499,6 +1500,7 @@ Public Class frmMain
         tsbShowEmergency_Click_Sub(pSettings.ShowEmergency)
     End Sub
     Private Sub tsbShowEmergency_Click_Sub(tsbShowEmergency_Checked As Boolean)
+        tsbShowEmergency.Checked = tsbShowEmergency_Checked
         ucMain1.pnlEmergency.Visible = tsbShowEmergency_Checked
 
         If tsbShowEmergency_Checked Then
@@ -1516,6 +1518,7 @@ Public Class frmMain
     End Sub
 
     Private Sub tsbShowTables_Click_Sub(tsbShowTables_Checked As Boolean)
+        tsbShowTables.Checked = tsbShowTables_Checked
         ucMain1.pnlTables.Visible = tsbShowTables_Checked
 
         If tsbShowTables_Checked Then

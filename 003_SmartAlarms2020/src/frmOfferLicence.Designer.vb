@@ -31,7 +31,7 @@ Partial Class frmOfferLicence
         'btnLicenceRequest
         '
         Me.btnLicenceRequest.BackColor = System.Drawing.Color.FromArgb(CType(CType(216, Byte), Integer), CType(CType(231, Byte), Integer), CType(CType(242, Byte), Integer))
-        Me.btnLicenceRequest.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.btnLicenceRequest.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnLicenceRequest.Font = New System.Drawing.Font("Arial", 11.0!, System.Drawing.FontStyle.Bold)
         Me.btnLicenceRequest.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.btnLicenceRequest.Image = CType(resources.GetObject("btnLicenceRequest.Image"), System.Drawing.Image)

@@ -64,4 +64,45 @@ Public Class LicenceTests
             Save_Warning_Counter_On_Registry(saved)
         End Try
     End Sub
+
+    ' Issue 13: the offer form's own checks refuse a request with no phone number; the form stays
+    ' open and nothing is sent or saved until a full request goes out.
+    <Fact>
+    Public Sub RefusedLicenceRequestKeepsTheFormOpenUntilAFullOneIsSent()
+        MainPath = Path.Combine(Path.GetTempPath(), "offer_" & Guid.NewGuid.ToString("N")) & "/"
+        Directory.CreateDirectory(MainPath)
+        Dim outbox As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../results/outbox"))
+        Dim sent As Func(Of Integer) = Function() If(Directory.Exists(outbox), Directory.GetFiles(outbox, "*.txt").Length, 0)
+        Dim before As Integer = sent()
+        selWs = New SmartBellWs1.WSSoapClient
+        pSettings.Reset(Prog_Kind)
+        pSettings.Request_Sended = False
+        pSettings.ContactName = "Dana" : pSettings.MailAddress = "dana@school.org" : pSettings.PhoneNum = ""
+        Dim offer As frmOfferLicence = Smart_Alarms_2020.My.MyProject.Forms.frmOfferLicence
+        Dim afterRefusal As String = "closed"
+        ' Message boxes are answered as they come up; the request is sent without and then with a phone.
+        Dim answer As New Timer With {.Interval = 100, .Enabled = True}
+        AddHandler answer.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(m) m.GetType.Name = "MessageBoxForm").ToList().ForEach(Sub(m) m.Close())
+        Dim clicks As Integer = 0
+        Dim drive As New Timer With {.Interval = 300, .Enabled = True}
+        AddHandler drive.Tick, Sub()
+                                   clicks += 1
+                                   If clicks = 2 Then
+                                       afterRefusal = $"{offer.Visible} {pSettings.Request_Sended} {File.Exists(MainPath & "Setting.txt")} {sent() - before}"
+                                       offer.uc1.txtPhoneNum.Text = "050-1234567"
+                                   End If
+                                   drive.Stop()
+                                   If clicks <= 2 Then offer.btnLicenceRequest.PerformClick()
+                                   drive.Start()
+                               End Sub
+        Using f As New frmMain
+            f.prClientId = "001122334455"
+            f.conClientStatus = "Status_Unregistered"
+        End Using
+        drive.Dispose() : answer.Dispose()
+        Assert.Equal("True False False 0", afterRefusal)
+        Assert.True(pSettings.Request_Sended)
+        Assert.Contains("Request_Sended~Boolean~True", File.ReadAllText(MainPath & "Setting.txt"))
+        Assert.Equal(1, sent() - before)
+    End Sub
 End Class
