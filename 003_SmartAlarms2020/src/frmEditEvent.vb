@@ -274,7 +274,7 @@ Public Class frmEditEvent
 
     End Sub
     Private Sub dtpStart_ValueChanged(sender As Object, e As EventArgs) Handles dtpEnd.ValueChanged, dtpStart.ValueChanged
-
+        SubEvents_DurationChange()
     End Sub
 
     Private Sub btnSelectIcon_Click(sender As Object, e As EventArgs) Handles btnSelectIcon.Click

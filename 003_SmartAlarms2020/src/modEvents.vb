@@ -645,9 +645,9 @@ Module modEvents
 			.Item(Ev_Cancel) = False
 			.Item(Ev_ID) = "0000"
 			.Item(Ev_Icon_FN) = ""
-			.Item(Ev_SubEvevtPro0) = ""
-			.Item(Ev_SubEvevtPro1) = ""
-			.Item(Ev_SubEvevtPro2) = ""
+			.Item(Ev_SubEvevtPro0) = subEventStr(True, 0, 100, False, "")
+			.Item(Ev_SubEvevtPro1) = subEventStr(True, 0, 100, False, "")
+			.Item(Ev_SubEvevtPro2) = subEventStr(True, 0, 100, False, "")
 			.Item(Ev_URL) = ""
 
 			.Item(Ev_AudioInfo0) = ""

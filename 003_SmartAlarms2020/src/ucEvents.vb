@@ -107,18 +107,8 @@ Partial Public Class ucEvents
                         MsgBox("prFileName" & vbNewLine & "File Not Found" & vbNewLine & myFilename)
                     End If
                 End If
-                ' The first load goes through RefreshBinding for full column setup and ID
-                ' renumbering. Later loads only rebuild the two views and the column order.
-                If DvEvents Is Nothing Then
-                    RefreshBinding()
-                Else
-                    DvEvents = New DataView(dtEvents)
-                    DvEventsDaily = New DataView(dtEvents)
-                    DvEvents.Sort = "Start, ID ASC"
-                    DvEventsDaily.Sort = DvEvents.Sort
-                    dgEvents.DataSource = DvEvents
-                    SetColsOrder()
-                End If
+                ' Every load goes through RefreshBinding for full column setup and ID renumbering.
+                RefreshBinding()
                 UpdateTitle()
                 Refresh()
             End If
@@ -634,6 +624,8 @@ Partial Public Class ucEvents
             For i As Int16 = 0 To 2
                 .ucSubEvents(i).SetFileList()
             Next
+            ' Advance comes first, so that an advanced event's end is not made to follow its start.
+            .chkAdvance.Checked = Drv("Advance")
             ' Times are shown as a fixed base day plus seconds, because the pickers display only
             ' the time part.
             Dim [Start] As TimeSpan = StringToTimeSpan(Drv("Start").ToString)
@@ -644,7 +636,6 @@ Partial Public Class ucEvents
             .ucSubEvents(1).PropertiesStr = Drv("SubEvevtPro1")
             .ucSubEvents(2).PropertiesStr = Drv("SubEvevtPro2")
             .ucEditUrl1.txtUrl.Text = Drv("URL").ToString
-            .chkAdvance.Checked = Drv("Advance")
             ' A negative Music_Order is rewritten to 1 in the row before it selects the combo
             ' item.
             If Drv("Music_Order") < 0 Then Drv("Music_Order") = CByte(1)
@@ -754,7 +745,7 @@ Partial Public Class ucEvents
                             ' becomes "SubEvevtPro2".
                             Dim SubEvevtProStr As String = "SubEvevtPro0".Replace("0", j.ToString)
                             DvEvents(i)(SubEvevtProStr) = .ucSubEvents(j).PropertiesStr
-                            DvEvents(i)("AudioInfo0".Replace("0", j.ToString)) = GetSubAudioInfo(DvEvents(i)(SubEvevtProStr), False)
+                            DvEvents(i)("AudioInfo0".Replace("0", j.ToString)) = GetSubAudioInfo(DvEvents(i)(SubEvevtProStr), j = 1)
                         Next
                     End If
                 Next

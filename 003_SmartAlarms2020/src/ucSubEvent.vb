@@ -20,11 +20,14 @@ Public Class ucSubEvent
             InterfaceLanguage = value
 
             items = cmbOrder.Items
-            ' Cleared first so repeated language changes do not duplicate the items.
+            ' Cleared first so repeated language changes do not duplicate the items; the selected
+            ' index is kept.
+            Dim selOrder As Integer = cmbOrder.SelectedIndex
             items.Clear()
             items.Add(Trans.gTrans(Trans.סדר_אקראי, InterfaceLanguage))
             items.Add(Trans.gTrans(Trans.סדר_לפי_א_ב, InterfaceLanguage))
             items.Add(Trans.gTrans(Trans.סדר_לפי_תאריך, InterfaceLanguage))
+            cmbOrder.SelectedIndex = selOrder
 
             lblDuration.Text = Trans.gTrans(Trans.משך_בשניות, InterfaceLanguage)
             lblOrder.Text = Trans.gTrans(Trans.סדר_המנגינות, InterfaceLanguage)

@@ -232,21 +232,15 @@ DoNothing:
 
     Private Sub tsbDeleteTable_Click(sender As Object, e As EventArgs) Handles tsbDelete.Click
         ' Deletes the file EventsTables\<Name>.Events of the selected row, so SelRowIndex must
-        ' point into DvEventsTables. Afterwards the selection moves one row up, or is cleared if
-        ' the first row was removed. With one table or none left, it is not changed.
+        ' point into DvEventsTables. Afterwards the events view leaves the deleted file for the
+        ' table of the date, as Find does, or for no file when none fits.
         If MsgBox(Trans.gTrans(Trans.הטבלה_הנבחרת_תמחק, InterfaceLanguage) & "!", cDictionary.MsgBoxStyle_Fun(MsgBoxStyle.YesNo, InterfaceLanguage), DvEventsTables(SelRowIndex)("Name")) = MsgBoxResult.Yes Then
             Try
                 Kill(MainPath + "EventsTables/" + DvEventsTables(SelRowIndex)("Name") + ".Events")
                 RefreshDtEventsTables(Hyear)
                 RefreshBinding()
-                If DvEventsTables.Count > 1 Then
-                    If SelRowIndex > 0 Then
-                        conSelRowIndex -= CShort(1)
-                    Else
-                        conSelRowIndex = -1
-                    End If
-
-                End If
+                FindTable()
+                If SelRowIndex < 0 Then RaiseEvent Table_Changed(No_File_Found)
             Catch ex As Exception
                 Dim EX1 As Exception = ex
                 MsgBox(EX1.Message)
@@ -504,6 +498,7 @@ DoNothing:
             .cmbMonthEnd.Text = CStr(Drv("MonthNameEnd"))
             .cmbMonthStart.Text = CStr(Drv("MonthNameStart"))
             .prPriority = CInt(Drv("Priority"))
+            .cmbPriority.SelectedIndex = CInt(Drv("Priority"))
             .cmbCalendarType.Text = CStr(Drv("CalendarType"))
         End With
     End Sub
@@ -533,8 +528,9 @@ DoNothing:
             .cmbDayStart.Text = CStr(Dr("DayStart"))
             .cmbMonthEnd.Text = CStr(Dr("MonthNameEnd"))
             .cmbMonthStart.Text = CStr(Dr("MonthNameStart"))
-            ' This overload selects the priority combo by index, so Priority must be a valid item
-            ' index. The DataRowView overload sets prPriority instead.
+            ' Both overloads set prPriority and select the priority combo by index, so Priority
+            ' must be a valid item index.
+            .prPriority = CInt(Dr("Priority"))
             .cmbPriority.SelectedIndex = CInt(Dr("Priority"))
             .cmbCalendarType.Text = CStr(Dr("CalendarType"))
         End With

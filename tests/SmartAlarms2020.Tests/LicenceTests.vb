@@ -78,29 +78,18 @@ Public Class LicenceTests
         pSettings.Reset(Prog_Kind)
         pSettings.Request_Sended = False
         pSettings.ContactName = "Dana" : pSettings.MailAddress = "dana@school.org" : pSettings.PhoneNum = ""
-        Dim offer As frmOfferLicence = Smart_Alarms_2020.My.MyProject.Forms.frmOfferLicence
-        Dim afterRefusal As String = "closed"
-        ' Message boxes are answered as they come up; the request is sent without and then with a phone.
-        Dim answer As New Timer With {.Interval = 100, .Enabled = True}
-        AddHandler answer.Tick, Sub() Application.OpenForms.Cast(Of Form)().Where(Function(m) m.GetType.Name = "MessageBoxForm").ToList().ForEach(Sub(m) m.Close())
-        Dim clicks As Integer = 0
-        Dim drive As New Timer With {.Interval = 300, .Enabled = True}
-        AddHandler drive.Tick, Sub()
-                                   clicks += 1
-                                   If clicks = 2 Then
-                                       afterRefusal = $"{offer.Visible} {pSettings.Request_Sended} {File.Exists(MainPath & "Setting.txt")} {sent() - before}"
-                                       offer.uc1.txtPhoneNum.Text = "050-1234567"
-                                   End If
-                                   drive.Stop()
-                                   If clicks <= 2 Then offer.btnLicenceRequest.PerformClick()
-                                   drive.Start()
-                               End Sub
+        Dim afterRefusal As String = "not shown"
         Using f As New frmMain
             f.prClientId = "001122334455"
-            f.conClientStatus = "Status_Unregistered"
+            Answering(DialogResult.OK, Sub(w)
+                                           Dim offer As frmOfferLicence = CType(w, frmOfferLicence)
+                                           offer.btnLicenceRequest.PerformClick()
+                                           afterRefusal = $"{offer.DialogResult} {pSettings.Request_Sended} {File.Exists(MainPath & "Setting.txt")} {sent() - before}"
+                                           offer.uc1.txtPhoneNum.Text = "050-1234567"
+                                           offer.btnLicenceRequest.PerformClick()
+                                       End Sub, Sub() f.conClientStatus = "Status_Unregistered")
         End Using
-        drive.Dispose() : answer.Dispose()
-        Assert.Equal("True False False 0", afterRefusal)
+        Assert.Equal("None False False 0", afterRefusal)
         Assert.True(pSettings.Request_Sended)
         Assert.Contains("Request_Sended~Boolean~True", File.ReadAllText(MainPath & "Setting.txt"))
         Assert.Equal(1, sent() - before)

@@ -1,0 +1,91 @@
+' Issue 14: the events editor and the tables list of the main window in edit mode, driven through
+' their buttons; the dialogs they open are answered as a user answers them.
+Public Class EventsTests
+    Implements IDisposable
+
+    ReadOnly Main As frmMain
+    ReadOnly Events As ucEvents
+    ' Adding a table saves the open one, so the shipped table is put back after each test.
+    ReadOnly SchoolDay As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "EventsTables/SchoolDay.Events")
+    ReadOnly Shipped As String = File.ReadAllText(SchoolDay)
+
+    Sub New()
+        ' A user who has sent the licence request and keeps the alert check off.
+        pSettings.Request_Sended = True
+        pSettings.CheckWebState = "None"
+        ' The events file's name is kept in a module; each new main window loads its table anew.
+        myFilename = ""
+        Main = Smart_Alarms_2020.My.MyProject.Forms.frmMain
+        Main.Show()
+        Main.conState = States.Edit_State
+        Events = Main.ucMain1.ucEvents1
+        Events.dgEvents.CurrentCell = Events.dgEvents("EventText", 0)
+    End Sub
+
+    Sub Dispose() Implements IDisposable.Dispose
+        Main.conState = States.Real_Time_State
+        Main.Dispose()
+        myFilename = ""
+        File.WriteAllText(SchoolDay, Shipped)
+    End Sub
+
+    <Fact>
+    Public Sub EditKeepsTheMusicOrderAndMovesTheEndWithTheStart()
+        Dim order As Object = DvEvents(0)("Music_Order")
+        Answering(DialogResult.Yes, Sub(w)
+                                        Dim f As frmEditEvent = CType(w, frmEditEvent)
+                                        f.dtpStart.Value = f.dtpStart.Value.AddMinutes(5)
+                                        f.btnOK.PerformClick()
+                                    End Sub, Sub() Events.tsbEditEvent.PerformClick())
+        Assert.Equal("08:05:03", DvEvents(0)("End"))
+        Assert.Equal(order, DvEvents(0)("Music_Order"))
+        ' An advanced event keeps its own end.
+        DvEvents(1)("Advance") = True
+        DvEvents(1)("End") = "10:10:00"
+        Events.dgEvents.CurrentCell = Events.dgEvents("EventText", 1)
+        Answering(DialogResult.Yes, Sub(w) CType(w, frmEditEvent).btnOK.PerformClick(), Sub() Events.tsbEditEvent.PerformClick())
+        Assert.Equal("10:10:00", DvEvents(1)("End"))
+    End Sub
+
+    <Fact>
+    Public Sub NewEventStartsWithItsSubEventsOff()
+        Answering(DialogResult.Yes, Sub(w) CType(w, frmEditEvent).btnOK.PerformClick(), Sub() Events.tsbEditEvent.PerformClick())
+        Dim enabled As String = ""
+        Answering(DialogResult.Yes, Sub(w) enabled = String.Join(" ", CType(w, frmEditEvent).ucSubEvents.Select(Function(s) s.chkEnable.Checked)),
+                  Sub() Events.tsbAddEvent.PerformClick())
+        Assert.Equal("False False False", enabled)
+    End Sub
+
+    <Fact>
+    Public Sub CopiedBackgroundIsDescribedAsAFolder()
+        DvEvents(0)("SubEvevtPro1") = subEventStr(True, 0, 80, True, "Music")
+        DvEvents(1)("ToDuplicate") = True
+        Answering(DialogResult.Yes, Sub(w) CType(w, frmEqual).btnOK.PerformClick(), Sub() Events.tsbMusicEQ.PerformClick())
+        Assert.Equal(GetSubAudioInfo(DvEvents(1)("SubEvevtPro1"), True), DvEvents(1)("AudioInfo1"))
+    End Sub
+
+    <Fact>
+    Public Sub AddedTableKeepsItsPriorityAndColumnsAndADeletedOneStaysGone()
+        Dim tables As ucTables = Main.ucMain1.ucAllTables1
+        Dim extra As String = MainPath & "EventsTables/Extra.Events"
+        Dim visible As Func(Of Integer) = Function() Events.dgEvents.Columns.Cast(Of DataGridViewColumn)().Count(Function(c) c.Visible)
+        Dim columns As Integer = visible()
+        Dim addTable As Action(Of Boolean) = Sub(ok) Answering(DialogResult.No, Sub(w)
+                                                                                   CType(w, frmEditTableProperties).txtName.Text = "Extra"
+                                                                                   If ok Then CType(w, frmEditTableProperties).btnOK.PerformClick()
+                                                                               End Sub, Sub() tables.tsbAddTable.PerformClick())
+        Try
+            addTable(True)
+            Assert.Equal(extra, Events.prFileName)
+            Assert.Equal(columns, visible())
+            Assert.Equal(1, DvEventsTables(tables.conSelRowIndex)("Priority"))
+
+            Answering(DialogResult.Yes, Nothing, Sub() tables.tsbDelete.PerformClick())
+            Assert.Equal(MainPath & "EventsTables/SchoolDay.Events", Events.prFileName)
+            addTable(False)
+            Assert.False(File.Exists(extra))
+        Finally
+            File.Delete(extra)
+        End Try
+    End Sub
+End Class
