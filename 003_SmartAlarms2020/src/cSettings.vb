@@ -106,7 +106,7 @@ Public Class cSettings
                 SplitterDistance = 546
                 WindowState = 0 'System.Windows.Forms.FormWindowState.Normal
                 SelMusicDir = ""
-                HolidaysFilename = "No Holidays.Hol"
+                HolidaysFilename = "No Holidays.hol"
                 AudioDeviceName = ""
                 CheckWebState = "Oref"
             Case Else
@@ -128,7 +128,7 @@ Public Class cSettings
                 SplitterDistance = 546
                 WindowState = 0 'System.Windows.Forms.FormWindowState.Normal
                 SelMusicDir = ""
-                HolidaysFilename = "No Holidays.Hol"
+                HolidaysFilename = "No Holidays.hol"
                 AudioDeviceName = ""
                 CheckWebState = "Oref"
 

@@ -174,11 +174,11 @@ Public Class frmHolidays
         ' once instead of leaving it pending.
         dtHolidaysNew.AcceptChanges()
         RefreshBinding()
-        ' Re-sorting can move the new row, so it is found again by its key before HolidaysIndex is
-        ' used for editing.
+        ' Re-sorting can move the new row, and another holiday may start on its day, so the row
+        ' itself is edited.
         SignRow(dr.Item("Days"))
         Dim EditMode As Boolean = False
-        EditHoliday_Sub(dvHolidaysNew.Item(HolidaysIndex), EditMode)
+        EditHoliday_Sub(dvHolidaysNew.Cast(Of DataRowView)().First(Function(v) v.Row Is dr), EditMode)
 
     End Sub
 
@@ -196,10 +196,9 @@ Public Class frmHolidays
             .conInterfaceLanguage = InterfaceLanguage
             .IsOkExit = False
             .ShowDialog()
-            ' A cancelled add removes the placeholder row; this relies on HolidaysIndex still
-            ' pointing at that new row.
+            ' A cancelled add removes the placeholder row itself.
             If Not .IsOkExit And Not EditMode Then
-                dvHolidaysNew.Item(HolidaysIndex).Delete()
+                Dv.Delete()
                 dtHolidaysNew.AcceptChanges()
             ElseIf .IsOkExit Then
                 BindDataRow_From_Form(Dv)
@@ -353,6 +352,7 @@ Public Class frmHolidays
             conFileChanged = False
             conIndex = 0
             conFileName = FInfo.Name
+            RefreshTableList()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -440,10 +440,10 @@ Public Class frmHolidays
         If NewName.Trim <> "" Then
 
             NewName &= ".hol"
-            ' The new name is set before the empty table is saved, so it is the current name when
-            ' the save runs.
-            conFileName = NewName
+            ' The current file's changes are asked about first; then the new name is set before the
+            ' empty table is saved, so it is the current name when the save runs.
             Holidays_AlramAboutChange(conFileChanged)
+            conFileName = NewName
             dtHolidaysNew = CreateNewHolidaysNewTable("Holidays")
             Save_Holidays_File()
             RefreshBinding()

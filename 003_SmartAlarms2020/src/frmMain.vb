@@ -1356,7 +1356,8 @@ Public Class frmMain
                         If bsp.EmptyDir Then
                             Exit Sub
                         End If
-                        .prIsLoop = True
+                        ' Only a folder of one file loops it; the timer moves through a longer list.
+                        .prIsLoop = (.prPlayListFiles.Length = 1)
                         .prVolume = Val(dvAudioSourcesEnable(4)("Volume"))
                         .Play()
                     End If

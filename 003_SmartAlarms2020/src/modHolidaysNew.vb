@@ -222,8 +222,8 @@ Module modHolidaysNew
     End Sub
 
     ''' <summary>
-    ''' The name of an existing file in the same folder that differs only in letter case (the
-    ''' settings hold "No Holidays.Hol" while frmHolidays adds ".hol"); otherwise FileName unchanged.
+    ''' The name of an existing file in the same folder that differs only in letter case (an older
+    ''' Setting.txt may hold "No Holidays.Hol" for "No Holidays.hol"); otherwise FileName unchanged.
     ''' </summary>
     Private Function ExistingFileName(ByVal FileName As String) As String
         Try

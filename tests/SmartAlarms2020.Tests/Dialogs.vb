@@ -18,4 +18,10 @@ Module Dialogs
         click()
         boxes.Dispose() : windows.Dispose()
     End Sub
+
+    ' Types text into an input box or a file dialog and presses its OK or Open button.
+    Sub TypeIn(w As Form, text As String)
+        w.Controls.OfType(Of TextBox)().Cast(Of Control)().Concat(w.Controls.OfType(Of ComboBox)().Where(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)).First().Text = text
+        w.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK" OrElse b.Text = "Open").PerformClick()
+    End Sub
 End Module

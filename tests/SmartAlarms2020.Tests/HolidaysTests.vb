@@ -6,7 +6,7 @@ Public Class HolidaysTests
     End Function
 
     ' A new table holding the holidays given as (name, first day, days), filled as frmHolidays does.
-    Private Shared Sub SetHolidays(ParamArray holidays As (Name As String, Start As Date, Days As Integer)())
+    Friend Shared Sub SetHolidays(ParamArray holidays As (Name As String, Start As Date, Days As Integer)())
         dtHolidaysNew = CreateNewHolidaysNewTable("Holidays")
         For Each h In holidays
             Dim dr As DataRow = NewDataRowHolidaysNew(dtHolidaysNew)

@@ -28,7 +28,7 @@ Public Class SoundTests
     End Sub
 
     ' 8 kHz mono 16-bit silence.
-    Private Shared Function Wav(file As String, seconds As Double) As String
+    Friend Shared Function Wav(file As String, seconds As Double) As String
         Dim data As Integer = CInt(8000 * seconds) * 2
         Using w As New BinaryWriter(IO.File.Create(file))
             w.Write("RIFF".ToCharArray()) : w.Write(36 + data) : w.Write("WAVEfmt ".ToCharArray())
@@ -39,7 +39,7 @@ Public Class SoundTests
         Return file
     End Function
 
-    Private Shared Function PumpUntil(done As Func(Of Boolean), seconds As Double) As Boolean
+    Friend Shared Function PumpUntil(done As Func(Of Boolean), seconds As Double) As Boolean
         Dim deadline = Now.AddSeconds(seconds)
         While Not done() AndAlso Now < deadline
             Application.DoEvents()

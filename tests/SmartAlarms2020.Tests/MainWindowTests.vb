@@ -1,6 +1,7 @@
-' Issue 14: the events editor and the tables list of the main window in edit mode, driven through
-' their buttons; the dialogs they open are answered as a user answers them.
-Public Class EventsTests
+' Issues 14 and 15: the events editor, the tables list, the music button and the holidays window of
+' the main window in edit mode, driven through their buttons; the dialogs they open are answered as
+' a user answers them.
+Public Class MainWindowTests
     Implements IDisposable
 
     ReadOnly Main As frmMain
@@ -87,5 +88,74 @@ Public Class EventsTests
         Finally
             File.Delete(extra)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub MusicButtonPlaysEachSongOfTheFolderInTurn()
+        Dim music As String = Path.Combine(Path.GetTempPath(), "music_" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(music)
+        SoundTests.Wav(music & "/a.wav", 0.5) : SoundTests.Wav(music & "/b.wav", 0.5)
+        pSettings.SelMusicDir = music
+        Dim played As New List(Of String)
+        AddHandler bsp.NormalMessage, Sub(s) played.Add(s)
+        Main.tsbPlayMusicFolder.PerformClick()
+        SoundTests.PumpUntil(Function() played.Count >= 2, 3)
+        bsp.CloseClip()
+        ' The folder's order is shuffled; the second song is the other one.
+        Assert.Equal(2, played.Take(2).Distinct().Count())
+    End Sub
+    ' The holidays window, with its editing tools, over a folder of its own holding School.hol.
+    Private Shared Function HolidaysWindow() As frmHolidays
+        MainPath = Path.Combine(Path.GetTempPath(), "holwin_" & Guid.NewGuid.ToString("N")) & "/"
+        pSettings.HolidaysFilename = "School.hol"
+        HolidaysTests.SetHolidays(("Sukkot", Today, 3))
+        Save_Holidays_File()
+        Dim f As New frmHolidays
+        f.Show()
+        f.chkAdvance.Checked = True
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub CancelledAddLeavesTheHolidayOfThatDay()
+        Using f = HolidaysWindow()
+            Answering(DialogResult.Yes, Nothing, Sub() f.tsbAdd.PerformClick())
+            Assert.Equal({"Sukkot"}, dtHolidaysNew.Rows.Cast(Of DataRow)().Select(Function(r) r("Name")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NewFileSavesTheCurrentEditsFirst()
+        Using f = HolidaysWindow()
+            Answering(DialogResult.Yes, Sub(w) CType(w, frmEditHolidayRecord).btnOK.PerformClick(), Sub() f.tsbAdd.PerformClick())
+            Answering(DialogResult.Yes, Sub(w) TypeIn(w, "Term"), Sub() f.tsbNewFile.PerformClick())
+            OpenHolidaysNewTable(MainPath & "Holidays/School.hol")
+            Assert.Equal(2, dtHolidaysNew.Rows.Count)
+            OpenHolidaysNewTable(MainPath & "Holidays/Term.hol")
+            Assert.Equal(0, dtHolidaysNew.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ImportedFileJoinsTheList()
+        Dim other As String = Path.Combine(Path.GetTempPath(), "import_" & Guid.NewGuid.ToString("N"))
+        Using f = HolidaysWindow()
+            Directory.CreateDirectory(other)
+            File.Copy(MainPath & "Holidays/School.hol", other & "/Exams.hol")
+            Answering(DialogResult.Yes, Sub(w) TypeIn(w, other & "/Exams.hol"), Sub() f.tsbImports.PerformClick())
+            Assert.Contains("Exams", f.cmbTables.Items.Cast(Of String)())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ShippedFileShowsItsDate()
+        MainPath = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c) & "/"
+        pSettings.Reset(Prog_Kind)
+        Dim shipped As New FileInfo(MainPath & "Holidays/No Holidays.hol")
+        Assert.True(shipped.Exists)
+        Using f As New frmHolidays
+            f.Show()
+            Assert.Equal(FormatDateTime(shipped.LastWriteTime, DateFormat.ShortDate), f.txtUpdatedAt.Text)
+        End Using
     End Sub
 End Class
