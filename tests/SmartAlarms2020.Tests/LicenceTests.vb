@@ -40,16 +40,20 @@ Public Class LicenceTests
         Assert.Equal("Status_Unregistered", Status(Record("Time_Limited", Today.AddDays(10), "False")))
     End Sub
 
+    ' The files in the stand-in's outbox: tests/run starts it with the outbox tests/results/outbox,
+    ' and this assembly runs from tests/SmartAlarms2020.Tests/bin/Debug/net48/.
+    Private Shared Function OutboxFiles() As String()
+        Dim outbox As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../results/outbox"))
+        Return If(Directory.Exists(outbox), Directory.GetFiles(outbox, "*.txt"), New String() {})
+    End Function
+
     <Fact>
     Public Sub FeedbackMailWritesOneOutboxFile()
-        ' tests/run starts the stand-in with the outbox tests/results/outbox; this assembly runs from
-        ' tests/SmartAlarms2020.Tests/bin/Debug/net48/.
-        Dim outbox As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../results/outbox"))
-        Dim before As String() = If(Directory.Exists(outbox), Directory.GetFiles(outbox, "*.txt"), New String() {})
+        Dim before As String() = OutboxFiles()
         Dim feedback As String = "Bells are late " & Guid.NewGuid.ToString("N") & vbCrLf & "second line"
         selWs = New SmartBellWs1.WSSoapClient
         Assert.True(selWs.SendContactUsMail("teacher@school.example", "info@alarms-vendor.example", "Feedback", feedback))
-        Dim added As String = Assert.Single(Directory.GetFiles(outbox, "*.txt").Except(before))
+        Dim added As String = Assert.Single(OutboxFiles().Except(before))
         ' Mono sends CRLF as LF.
         Assert.Contains("body: " & feedback.Replace(vbCrLf, vbLf), File.ReadAllText(added))
     End Sub
@@ -71,9 +75,7 @@ Public Class LicenceTests
     Public Sub RefusedLicenceRequestKeepsTheFormOpenUntilAFullOneIsSent()
         MainPath = Path.Combine(Path.GetTempPath(), "offer_" & Guid.NewGuid.ToString("N")) & "/"
         Directory.CreateDirectory(MainPath)
-        Dim outbox As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../results/outbox"))
-        Dim sent As Func(Of Integer) = Function() If(Directory.Exists(outbox), Directory.GetFiles(outbox, "*.txt").Length, 0)
-        Dim before As Integer = sent()
+        Dim before As Integer = OutboxFiles().Length
         selWs = New SmartBellWs1.WSSoapClient
         pSettings.Reset(Prog_Kind)
         pSettings.Request_Sended = False
@@ -84,7 +86,7 @@ Public Class LicenceTests
             Answering(DialogResult.OK, Sub(w)
                                            Dim offer As frmOfferLicence = CType(w, frmOfferLicence)
                                            offer.btnLicenceRequest.PerformClick()
-                                           afterRefusal = $"{offer.DialogResult} {pSettings.Request_Sended} {File.Exists(MainPath & "Setting.txt")} {sent() - before}"
+                                           afterRefusal = $"{offer.DialogResult} {pSettings.Request_Sended} {File.Exists(MainPath & "Setting.txt")} {OutboxFiles().Length - before}"
                                            offer.uc1.txtPhoneNum.Text = "050-1234567"
                                            offer.btnLicenceRequest.PerformClick()
                                        End Sub, Sub() f.conClientStatus = "Status_Unregistered")
@@ -92,6 +94,6 @@ Public Class LicenceTests
         Assert.Equal("None False False 0", afterRefusal)
         Assert.True(pSettings.Request_Sended)
         Assert.Contains("Request_Sended~Boolean~True", File.ReadAllText(MainPath & "Setting.txt"))
-        Assert.Equal(1, sent() - before)
+        Assert.Equal(1, OutboxFiles().Length - before)
     End Sub
 End Class
