@@ -395,6 +395,7 @@ Public Class frmHolidays
 
     Private Sub tsbSave_Click(sender As Object, e As EventArgs) Handles tsbSave.Click
         Save_Holidays_File()
+        SetStateLine()
     End Sub
 
     Private Sub chkAdvance_CheckedChanged(sender As Object, e As EventArgs) Handles chkAdvance.CheckedChanged

@@ -305,8 +305,8 @@ Public Class frmMain
         End Get
         Set(value As Boolean)
             If pSettings.Is_Hide <> value Then
-                pSettings.SaveSettings(MainPath + "Setting.txt")
                 pSettings.Is_Hide = value
+                pSettings.SaveSettings(MainPath + "Setting.txt")
             End If
             Select Case value
                 Case True

@@ -1,4 +1,4 @@
-' Issues 14 and 15: the events editor, the tables list, the music button and the holidays window of
+' Issues 14, 15 and 18: the events editor, the tables list, the music button, the tray and the holidays window of
 ' the main window in edit mode, driven through their buttons; the dialogs they open are answered as
 ' a user answers them.
 Public Class MainWindowTests
@@ -103,6 +103,15 @@ Public Class MainWindowTests
         bsp.CloseClip()
         ' The folder's order is shuffled; the second song is the other one.
         Assert.Equal(2, played.Take(2).Distinct().Count())
+    End Sub
+
+    <Fact>
+    Public Sub RestoredFromTheTraySavesTheWindowShown()
+        MainPath = Path.Combine(Path.GetTempPath(), "hide_" & Guid.NewGuid.ToString("N")) & "/"
+        Directory.CreateDirectory(MainPath)
+        Main.tsbMinimize.PerformClick()
+        Main.tsmi1.PerformClick()
+        Assert.Contains("Is_Hide~Boolean~False", File.ReadAllText(MainPath & "Setting.txt"))
     End Sub
     ' The holidays window, with its editing tools, over a folder of its own holding School.hol.
     Private Shared Function HolidaysWindow() As frmHolidays
