@@ -279,10 +279,9 @@ namespace cls_Check_Client_Status
                             bool b1 = bl;
                             bool b2 = Operators.CompareString(Conversions.ToString(withBlock1[i17].ToString().ToLower()), "true", false) == 0;
                             // A cell counts as boolean only if it reads "true" or "false" in any
-                            // case; one other value in any row keeps the column as string. Note &
-                            // binds tighter than |, so a "false" cell restores true even after an
-                            // earlier non-boolean row.
-                            bl = checked(b1 & b2 | Operators.CompareString(withBlock1[i17].ToString().ToLower(), "false", false) == 0);
+                            // case; one other value in any row keeps the column as string. Once
+                            // a non-boolean row is seen, later "false" cells do not restore true.
+                            bl = checked(b1 & (b2 | Operators.CompareString(withBlock1[i17].ToString().ToLower(), "false", false) == 0));
                         }
                     }
 

@@ -36,12 +36,13 @@ public class ClientStatusTests
     [Fact]
     public void TextTableReadsNameMarkersAndBooleanColumns()
     {
-        string text = "Clients<<Table Name>>Name~~Paid~~Note>>Dan~~True~~^^>>Ruth~~false~~a$$b>>";
+        string text = "Clients<<Table Name>>Name~~Paid~~Note~~Kind>>Dan~~True~~^^~~x>>Ruth~~false~~a$$b~~false>>";
         DataTable dt = modClientStatusRequest.ConvertStringToDataTable_WithoutTab(text);
         Assert.Equal("Clients", dt.TableName);
         Assert.Equal(2, dt.Rows.Count);
         Assert.Equal(typeof(bool), dt.Columns["Paid"].DataType);
         Assert.Equal(typeof(string), dt.Columns["Name"].DataType);
+        Assert.Equal(typeof(string), dt.Columns["Kind"].DataType);
         Assert.Equal(false, dt.Rows[1]["Paid"]);
         Assert.Equal("", dt.Rows[0]["Note"]);
         Assert.Equal("a\r\nb", dt.Rows[1]["Note"]);
