@@ -1,5 +1,5 @@
 ''' <summary>
-''' The Hebrew and civil calendar, as the day cells, the events and the tables call it (issue 3).
+''' The Hebrew and civil calendar, as the day cells, the events and the tables call it.
 ''' </summary>
 Public Class CalendarTests
 

@@ -1,4 +1,4 @@
-' Issue 7: the holidays table, the holiday lookups and the bells left silent on a holiday.
+' The holidays table, the holiday lookups and the bells left silent on a holiday.
 Public Class HolidaysTests
 
     Private Shared Function Civil(d As Date) As CSS.Civil_Date

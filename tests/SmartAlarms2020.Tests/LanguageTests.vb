@@ -1,7 +1,7 @@
 
 ''' <summary>
 ''' The interface language, English 0, Hebrew 1, Arabic 2 (cLanguage), through the dictionary and
-''' the Trans texts (issues 3 and 9).
+''' the Trans texts.
 ''' </summary>
 Public Class LanguageTests
 

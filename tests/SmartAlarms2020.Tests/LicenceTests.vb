@@ -1,5 +1,5 @@
 
-' Issue 6: the licence check against the bell service's stand-in (started by tests/run), the status
+' The licence check against the bell service's stand-in (started by tests/run), the status
 ' the program gives a client record, the feedback mail and the grace counter kept in the registry.
 Public Class LicenceTests
 
@@ -69,7 +69,7 @@ Public Class LicenceTests
         End Try
     End Sub
 
-    ' Issue 13: the offer form's own checks refuse a request with no phone number; the form stays
+    ' The offer form's own checks refuse a request with no phone number; the form stays
     ' open and nothing is sent or saved until a full request goes out.
     <Fact>
     Public Sub RefusedLicenceRequestKeepsTheFormOpenUntilAFullOneIsSent()

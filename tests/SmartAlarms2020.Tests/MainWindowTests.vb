@@ -1,4 +1,4 @@
-' Issues 14, 15 and 18: the events editor, the tables list, the music button, the tray and the holidays window of
+' The events editor, the tables list, the music button, the tray and the holidays window of
 ' the main window in edit mode, driven through their buttons; the dialogs they open are answered as
 ' a user answers them.
 Public Class MainWindowTests

@@ -1,5 +1,5 @@
 
-' Issue 8: the alerts answer handled by frmMain.webClientSiren_SUB, which turns the siren (audio
+' The alerts answer handled by frmMain.webClientSiren_SUB, which turns the siren (audio
 ' state 5) on and off.
 Public Class SirenTests
 

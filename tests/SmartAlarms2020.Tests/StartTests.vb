@@ -1,5 +1,5 @@
 
-' Issue 10: the start. The main window is loaded as the program's start loads it (the default
+' The start. The main window is loaded as the program's start loads it (the default
 ' instance of My.Forms), against the copy of the data folder that the build puts beside the exe.
 Public Class StartTests
 
