@@ -32,16 +32,16 @@ namespace cls_Check_Client_Status
                 Dt.Columns.Add(NewColumnName, NewType);
                 // With no rows this gives -1 and the loop body never runs; the short counter
                 // limits tables to 32767 rows.
-                short i18 = Conversions.ToShort(Operators.SubtractObject(Dt.Rows.Count, 1));
-                short r52 = 0;
-                while (r52 <= i18)
+                short lastRow = Conversions.ToShort(Operators.SubtractObject(Dt.Rows.Count, 1));
+                short row = 0;
+                while (row <= lastRow)
                 {
                     {
-                        var withBlock = Dt.Rows[r52];
-                        withBlock[NewColumnName] = DefaultValue;
+                        var dataRow = Dt.Rows[row];
+                        dataRow[NewColumnName] = DefaultValue;
                     }
 
-                    checked { r52 += 1; }
+                    checked { row += 1; }
                 }
             }
         }
@@ -50,8 +50,8 @@ namespace cls_Check_Client_Status
         {
             // Every client column is created as string with an empty default, including the date
             // and Service_Right columns.
-            for (short r52 = Conversions.ToShort(Operators.SubtractObject(modClientStatusRequest.allColumns.Count, 1)), i17 = 0; i17 <= r52; i17 += 1)
-                AddColumnToTable(ref DT, modClientStatusRequest.allColumns[i17], typeof(string), "");
+            for (short lastColumn = Conversions.ToShort(Operators.SubtractObject(modClientStatusRequest.allColumns.Count, 1)), i = 0; i <= lastColumn; i += 1)
+                AddColumnToTable(ref DT, modClientStatusRequest.allColumns[i], typeof(string), "");
             return;
         }
 
@@ -196,18 +196,18 @@ namespace cls_Check_Client_Status
             {
                 var Dt1 = new DataTable();
                 {
-                    var withBlock = Strings.Split(AllText, modVariables.SepTableName, -1, CompareMethod.Binary);
+                    var parts = Strings.Split(AllText, modVariables.SepTableName, -1, CompareMethod.Binary);
                     // A table name is taken only when the "<<Table Name>>" marker appears exactly
                     // once; otherwise the whole text, marker and all, is parsed as rows.
-                    if (withBlock.Length == 2)
+                    if (parts.Length == 2)
                     {
-                        Dt1.TableName = withBlock[0];
-                        AllText = withBlock[1];
+                        Dt1.TableName = parts[0];
+                        AllText = parts[1];
                     }
                 }
 
                 string[] RowsArr = Strings.Split(AllText, modVariables.sNewLine, -1, CompareMethod.Binary);
-                int i17;
+                int i;
                 // Strings.Split on non-empty text always returns at least one element, so this
                 // branch is never taken.
                 if (RowsArr.Length == 0)
@@ -217,97 +217,92 @@ namespace cls_Check_Client_Status
                 }
 
                 var sArray = Strings.Split(RowsArr[0], modVariables.sTab, -1, CompareMethod.Binary);
-                short j16 = checked((short)(Information.UBound(sArray, 1) + 1));
-                for (i17 = 1; i17 <= j16; i17 = checked(i17 + 1))
+                short columnCount = checked((short)(Information.UBound(sArray, 1) + 1));
+                for (i = 1; i <= columnCount; i = checked(i + 1))
                 {
-                    if (i17 > 1)
+                    if (i > 1)
                     {
                         // Only a name equal to the one just before it gets "A" appended; a repeat
                         // of a name further back still throws a DuplicateNameException from
                         // Columns.Add.
-                        if (Operators.CompareString(sArray[i17 - 1], sArray[checked(i17 - 2)], false) == 0)
+                        if (Operators.CompareString(sArray[i - 1], sArray[checked(i - 2)], false) == 0)
                         {
-                            sArray[i17 - 1] = sArray[checked(i17 - 1)] + "A";
+                            sArray[i - 1] = sArray[checked(i - 1)] + "A";
                         }
                     }
 
-                    Dt1.Columns.Add(sArray[checked(i17 - 1)], typeof(string));
+                    Dt1.Columns.Add(sArray[checked(i - 1)], typeof(string));
                 }
 
                 // Counters are short, so more than 32767 rows or columns overflows in checked
                 // arithmetic and throws.
-                short i18 = checked((short)Information.UBound(RowsArr, 1));
-                for (i17 = 1; i17 <= i18; i17 = checked(i17 + 1))
+                short lastLine = checked((short)Information.UBound(RowsArr, 1));
+                for (i = 1; i <= lastLine; i = checked(i + 1))
                 {
-                    var tA = Strings.Split(RowsArr[i17], modVariables.sTab, -1, CompareMethod.Binary);
+                    var tA = Strings.Split(RowsArr[i], modVariables.sTab, -1, CompareMethod.Binary);
                     // Reading stops at the first row with fewer fields than the header, so later
                     // rows are dropped, including the empty piece a trailing ">>" leaves at the
                     // end.
                     if (Information.UBound(tA, 1) < Information.UBound(sArray, 1))
                         break;
                     DataRow Nr = Dt1.NewRow();
-                    short i20 = checked((short)Information.UBound(sArray, 1));
-                    for (short j17 = 0; j17 <= i20; j17 = checked((short)unchecked(j17 + 1)))
+                    short lastField = checked((short)Information.UBound(sArray, 1));
+                    for (short j = 0; j <= lastField; j = checked((short)unchecked(j + 1)))
                     {
                         // "^^" marks an empty field and "$$" stands for a line break, so cell text
                         // can't contain the "~~" and ">>" separators.
-                        if (Operators.CompareString(tA[j17], "^^", false) == 0)
+                        if (Operators.CompareString(tA[j], "^^", false) == 0)
                         {
-                            tA[j17] = "";
+                            tA[j] = "";
                         }
 
-                        tA[j17] = tA[j17].Replace("$$", "\r\n");
-                        Nr[j17] = tA[j17];
+                        tA[j] = tA[j].Replace("$$", "\r\n");
+                        Nr[j] = tA[j];
                     }
 
                     Dt1.Rows.Add(Nr);
                 }
 
                 var Dt3 = new DataTable();
-                bool bl;
-                short r52 = checked((short)(Dt1.Columns.Count - 1));
+                bool allBoolean;
+                short lastColumn = checked((short)(Dt1.Columns.Count - 1));
+                short lastRow = checked((short)(Dt1.Rows.Count - 1));
 
-                for (i17 = 0; i17 <= r52; i17 = checked(i17 + 1))
+                for (i = 0; i <= lastColumn; i = checked(i + 1))
                 {
-                    Dt3.Columns.Add(Dt1.Columns[i17].ColumnName);
-                    bl = true;
-                    short i19 = checked((short)(Dt1.Rows.Count - 1));
-                    for (short j17 = 0; j17 <= i19; j17 = checked((short)unchecked(j17 + 1)))
+                    Dt3.Columns.Add(Dt1.Columns[i].ColumnName);
+                    allBoolean = true;
+                    for (short j = 0; j <= lastRow; j = checked((short)unchecked(j + 1)))
                     {
                         {
-                            var withBlock1 = Dt1.Rows[j17];
-                            bool b1 = bl;
-                            bool b2 = Operators.CompareString(Conversions.ToString(withBlock1[i17].ToString().ToLower()), "true", false) == 0;
+                            var dataRow = Dt1.Rows[j];
+                            bool isTrue = Operators.CompareString(dataRow[i].ToString().ToLower(), "true", false) == 0;
                             // A cell counts as boolean only if it reads "true" or "false" in any
                             // case; one other value in any row keeps the column as string. Once
                             // a non-boolean row is seen, later "false" cells do not restore true.
-                            bl = checked(b1 & (b2 | Operators.CompareString(withBlock1[i17].ToString().ToLower(), "false", false) == 0));
+                            allBoolean = allBoolean & (isTrue | Operators.CompareString(dataRow[i].ToString().ToLower(), "false", false) == 0);
                         }
                     }
 
-                    // An empty table keeps every column as string, since bl stays true with no
-                    // rows to test.
-                    if (bl & Dt1.Rows.Count > 0)
-                        Dt3.Columns[i17].DataType = typeof(bool);
+                    // An empty table keeps every column as string, since allBoolean stays true
+                    // with no rows to test.
+                    if (allBoolean & Dt1.Rows.Count > 0)
+                        Dt3.Columns[i].DataType = typeof(bool);
                     else
-                        Dt3.Columns[i17].DataType = typeof(string);
+                        Dt3.Columns[i].DataType = typeof(string);
                 }
 
-                short i21 = checked((short)(Dt1.Rows.Count - 1));
-                for (i17 = 0; i17 <= i21; i17 = checked(i17 + 1))
+                for (i = 0; i <= lastRow; i = checked(i + 1))
                     Dt3.Rows.Add();
-                short i22 = checked((short)(Dt1.Columns.Count - 1));
-                for (i17 = 0; i17 <= i22; i17 = checked(i17 + 1))
+                for (i = 0; i <= lastColumn; i = checked(i + 1))
                 {
-                    short i23 = checked((short)(Dt1.Rows.Count - 1));
-                    for (short j17 = 0; j17 <= i23; j17 = checked((short)unchecked(j17 + 1)))
+                    for (short j = 0; j <= lastRow; j = checked((short)unchecked(j + 1)))
                     {
-                        var withBlock2 = Dt1.Rows[j17];
+                        var dataRow = Dt1.Rows[j];
                         // Values are written back as text; a bool column accepts "True"/"False"
                         // strings and converts them, and the "true"/"false" check above ensures
                         // every cell in such a column converts.
-                        Dt3.Rows[j17][i17] = withBlock2[i17].ToString();
-                        withBlock2 = null;
+                        Dt3.Rows[j][i] = dataRow[i].ToString();
                     }
                 }
 
