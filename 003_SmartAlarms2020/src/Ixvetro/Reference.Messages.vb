@@ -5,7 +5,7 @@ Option Explicit On
 Namespace Ixvetro
     
     ' The message contracts and bodies of the Ixvetro WSSoap operations that Reference.vb and
-    ' zWcf_Dordeza1-2.vb do not hold, in the same form as those of SmartBellWs1: unwrapped, Body is
+    ' Reference.GetCurrentTimeUtc.vb do not hold, in the same form as those of SmartBellWs1: unwrapped, Body is
     ' <Op> or <Op>Response in the service namespace of WSSoap, and <Op>Result comes first in a
     ' response body.
     

@@ -5,10 +5,11 @@ Option Explicit On
 Namespace SmartBellWs1
     
     ' The message contracts of the WSSoap operations, and the request and response bodies that
-    ' Reference.vb, Reference.2.vb and Reference.3.vb do not hold. The contracts are unwrapped: Body
-    ' is the SOAP body element itself, <Op> for a request and <Op>Response for a response, in the
-    ' service namespace of WSSoap. In a response body <Op>Result comes first, then the values that
-    ' the client's wrapper takes ByRef, in the order of its parameters.
+    ' Reference.vb, Reference.FileBodies.vb and Reference.FolderAndSegmentBodies.vb do not hold.
+    ' The contracts are unwrapped: Body is the SOAP body element itself, <Op> for a request and
+    ' <Op>Response for a response, in the service namespace of WSSoap. In a response body
+    ' <Op>Result comes first, then the values that the client's wrapper takes ByRef, in the order
+    ' of its parameters.
     
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
