@@ -46,7 +46,7 @@ namespace cYishuvimAreas
             // check if file is empty
 
             string[] AllLines = Strings.Split(AllText, "\r\n");
-            if (Information.UBound((Array)AllLines, 1) < 0)
+            if (Information.UBound(AllLines, 1) < 0)
             {
                 return null;
             }
@@ -54,7 +54,7 @@ namespace cYishuvimAreas
 
             // Create column.
             short i;
-            var loopTo = (short)(Information.UBound((Array)head_row, 1));
+            var loopTo = (short)(Information.UBound(head_row, 1));
             for (i = 0; i <= loopTo; i++)
             {
                 // Empty header cells add no column, yet row values are set by position, so an
@@ -76,20 +76,20 @@ namespace cYishuvimAreas
             }
 
             // Convert data from TXT to DataTable
-            var loopTo1 = (short)(Information.UBound((Array)AllLines, 1));
+            var loopTo1 = (short)(Information.UBound(AllLines, 1));
             for (i = 1; i <= loopTo1; i++)
             {
                 string[] line = Strings.Split(AllLines[i], "\t");
                 // A line with fewer fields than the header stops the whole load, not just that
                 // line, so any rows after a short or blank line are dropped.
-                if (Information.UBound((Array)line, 1) < Information.UBound((Array)head_row, 1))
+                if (Information.UBound(line, 1) < Information.UBound(head_row, 1))
                 {
                     break;
                 }
 
                 DataRow row = dt.NewRow();
                 short X;
-                var loopTo2 = (short)(Information.UBound((Array)head_row, 1));
+                var loopTo2 = (short)(Information.UBound(head_row, 1));
                 for (X = 0; X <= loopTo2; X++)
                 {
                     // The data format cannot hold an empty field or a line break, so "^^" marks an
