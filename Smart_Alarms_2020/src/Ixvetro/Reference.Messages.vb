@@ -5,9 +5,9 @@ Option Explicit On
 Namespace Ixvetro
     
     ' The message contracts and bodies of the Ixvetro WSSoap operations that Reference.vb and
-    ' Reference.GetCurrentTimeUtc.vb do not hold, in the same form as those of SmartBellWs1: unwrapped, Body is
-    ' <Op> or <Op>Response in the service namespace of WSSoap, and <Op>Result comes first in a
-    ' response body.
+    ' Reference.GetCurrentTimeUtc.vb do not hold, in the same form as those of SmartBellWs1:
+    ' unwrapped, Body is <Op> or <Op>Response in the service namespace of WSSoap, and <Op>Result
+    ' comes first in a response body.
     
     <System.Diagnostics.DebuggerStepThroughAttribute(),  _
      System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
