@@ -992,7 +992,7 @@ Public Module ModAstroFunction
         '
         M = (ET - 2451545.0) / 36525.0
 
-        Obliquity = 23.444846666666667 - 0.013004166666666666 * M -
+        Obliquity = 23.439291111111111 - 0.013004166666666666 * M -
                     0.0000001638888888888889 * M ^ 2 + 0.0000005036111111111111 * M ^ 3
 
     End Function
@@ -1196,7 +1196,7 @@ Public Module ModAstroFunction
 
     Public Function EarthRadius(ByVal Latitude As Single) As Double
         'Computes the radius of the Earth, in kilometers
-        Return CDbl(6378.14 * (0.9983271 + 0.0016764 * Cosine(2 * Latitude) - 0.0000035 * Math.Cos(4 * Latitude)))
+        Return CDbl(6378.14 * (0.9983271 + 0.0016764 * Cosine(2 * Latitude) - 0.0000035 * Cosine(4 * Latitude)))
     End Function
 
     Public Sub SunData(ByVal ET As Double, ByVal TP As CSS.PlaceProperties, ByRef Star As CSS.StarData)
