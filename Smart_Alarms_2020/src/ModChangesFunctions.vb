@@ -193,7 +193,7 @@ Module ModChangesFunctions
             If e = 0 Then
                 b = Mid(LongString, d + 1, Len(LongString) - d)
             Else
-                b = Mid(LongString, d + 1, CShort(e - d))
+                b = Mid(LongString, d + 1, CShort(e - d - 1))
                 c = Mid(LongString, e + 1, Len(LongString) - e)
             End If
         End If
