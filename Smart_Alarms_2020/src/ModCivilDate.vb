@@ -512,16 +512,16 @@ L0:
             Case CalendarWeekRule.FirstFourDayWeek
                 If DaysSinceBeginningWeek <= 4 Then
 
-                    DaysSinceBeginningOfYear = DaysSinceBeginningOfYear + DaysSinceBeginningWeek
+                    DaysSinceBeginningOfYear = DaysSinceBeginningOfYear + DaysSinceBeginningWeek + 6
 
                 Else
-                    DaysSinceBeginningOfYear = CShort(DaysSinceBeginningOfYear + (DaysSinceBeginningWeek - 7))
+                    DaysSinceBeginningOfYear = CShort(DaysSinceBeginningOfYear + (DaysSinceBeginningWeek - 1))
                 End If
             Case CalendarWeekRule.FirstFullWeek
                 If DaysSinceBeginningWeek = 1 Then
                     DaysSinceBeginningOfYear = DaysSinceBeginningOfYear + 7
                 Else
-                    DaysSinceBeginningOfYear = DaysSinceBeginningOfYear + -7
+                    DaysSinceBeginningOfYear = DaysSinceBeginningOfYear + DaysSinceBeginningWeek - 1
                 End If
         End Select
         Return CShort(Int(DaysSinceBeginningOfYear / 7))
