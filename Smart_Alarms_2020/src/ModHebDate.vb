@@ -215,7 +215,7 @@ Public Module ModHebDate
                 If MyHebDate.Day = 6 Then Hag = "א׳ דשבועות"
                 If MyHebDate.Day = 7 And Chool Then Hag = "ב׳ דשבועות"
             Case 11 'Av
-                Dim Wd As Short = HebDateToDay(MyHebDate, 0) '  Wd = 7 then its Shabbat
+                Dim Wd As Short = HebDateToDay(HebrewDate(MyHebDate.Year, MyHebDate.Month + If(IsLeap(MyHebDate.Year), 1, 0), MyHebDate.Day, MyHebDate.Hours), 0) '  Wd = 7 then its Shabbat
                 ' If Av 9 falls on the Sabbath, the fast moves to Sunday the 10th.
                 If MyHebDate.Day = 9 And Wd <> 7 Then Hag = "צום תשעה באב"
                 If MyHebDate.Day = 10 And Wd = 1 Then Hag = "צום תשעה באב"
