@@ -37,8 +37,10 @@ Module StringsFunctions
     End Function
 
     Public Function StringToTimeSpan(ByVal Str As String) As TimeSpan
-        ' After lowercasing, "am" is dropped and "pm" adds 12 hours: "2:30 PM" gives 14:30.
+        ' After lowercasing, "am" is dropped and "pm" adds 12 hours: "2:30 PM" gives 14:30. The
+        ' twelve o'clock hour reads as 0 with "am" and as 12 with "pm".
         Str = Str.ToLower
+        Dim IsAm As Boolean = Str.Contains("am")
         Str = Str.Replace("am", "").Trim
         Dim MyAdd As Int16 = 0
         If Str.Contains("pm") Then
@@ -46,6 +48,7 @@ Module StringsFunctions
             Str = Str.Replace("pm", "").Trim
         End If
         Dim MyA() As String = Split(Str, ":")
+        If Val(MyA(0)) = 12 AndAlso (MyAdd = 12 OrElse IsAm) Then MyAdd = MyAdd - 12
         Select Case MyA.Length
             Case 1
                 StringToTimeSpan = New TimeSpan(Val(MyA(0)) + MyAdd, 0, 0)
@@ -238,7 +241,7 @@ Module StringsFunctions
             b = Mid(LongString, f + 1, Len(LongString) - f)
             Exit Sub
         End If
-        b = Mid(LongString, f + 1, f2 - f)
+        b = Mid(LongString, f + 1, f2 - f - 1)
         c = Mid(LongString, f2 + 1, Len(LongString) - f2)
     End Sub
 
