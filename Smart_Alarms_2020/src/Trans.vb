@@ -211,7 +211,7 @@ Module Trans
     Public ייבא_מערכת_שעות_מלוח_המחשב As String() = {"ייבא מערכת שעות מלוח המחשב", "Import events from the clipboard", "أحداث الاستيراد من الحافظة"}
     Public ייבא_רישיון As String() = {"ייבא רישיון", "Import Licence", "تحميل الترخيص"}
     Public ימים As String() = {"ימים", "Days", "ايام"}
-    Public יציאה_אם_המשתמש_אינו_רוצה_להעתיק_לספרית_התוכנה As String() = {"יציאה אם המשתמש אינו רוצה להעתיק לספרית התוכנה", "Exit Sub", "الخروج إذا كان المستخدم لا يريد النسخ لمكتبة البرنامج"}
+    Public יציאה_אם_המשתמש_אינו_רוצה_להעתיק_לספרית_התוכנה As String() = {"יציאה אם המשתמש אינו רוצה להעתיק לספרית התוכנה", "Exit if the user does not want to copy to the software directory", "الخروج إذا كان المستخدم لا يريد النسخ لمكتبة البرنامج"}
     Public יש_בעיה_בכרטיס_הקול As String() = {"יש בעיה בכרטיס הקול", "Audio Device Problem", "يوجد مشكلة في بطاقة الصوت"}
     Public יש_בעיה_בפתיחת_הקובץ As String() = {"יש בעיה בפתיחת הקובץ", "Audio File Problem", "مشكلة في فتح الملف"}
     Public יש_תקשורת_עם_פיקוד_העורף As String() = {"יש תקשורת עם פיקוד העורף", "Communicating with HFC", "التواصل مع HFC"}
