@@ -161,7 +161,7 @@ Public Class cBassPlayer
                 ' OverflowException, which is reported by the Catch.
                 For n1 As Int16 = 0 To myPlaylistFiles.Length - 1
                     fi = New FileInfo(myPlaylistFiles(n1))
-                    If fi.Exists And fi.Length > 100 Then
+                    If fi.Exists AndAlso fi.Length > 100 Then
                         Dim Ext As String = fi.Extension.ToLower.Replace(".", "")
                         ' Extensions are compared lower-case without the dot. wmv is accepted here
                         ' but not in the folder scan of prMusicDir.
@@ -464,7 +464,10 @@ Public Class cBassPlayer
                 If ErrN = BASSError.BASS_ERROR_BUFLOST Then
                     Bass.BASS_Free()
                     bErr = Bass.BASS_Init(myDeviceIndex + 1, 44100, BASSInit.BASS_DEVICE_DEFAULT, New IntPtr(prWinInt))
-                    bErr = Bass.BASS_ChannelPlay(stream, False)
+                    If OpenMediaFile(StrFileName) Then
+                        If myIsLoop Then Bass.BASS_ChannelFlags(stream, BASSFlag.BASS_SAMPLE_LOOP, BASSFlag.BASS_SAMPLE_LOOP)
+                        bErr = Bass.BASS_ChannelPlay(stream, False)
+                    End If
                 Else
                     ErrorReport("Play", "BASS_ChannelPlay")
                 End If
@@ -729,7 +732,7 @@ Public Class cBassPlayer
     Sub PrintOnLogFile(Txt As String)
 
         If Txt = "Clear" Then
-            FileOpen(1, MainPath & "GeneralData\LogFile.txt", OpenMode.Output)
+            FileOpen(1, MainPath & "LogFile.txt", OpenMode.Output)
             FileClose(1)
         End If
         FileOpen(1, MainPath & "LogFile.txt", OpenMode.Append)

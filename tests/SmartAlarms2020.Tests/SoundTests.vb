@@ -65,12 +65,12 @@ Public Class SoundTests
     End Sub
 
     <Fact>
-    Sub Playlist_NamingMissingFile_RaisesErrMessage_AndPlaysNothing()
-        Dim missing = Dir & "Media/gone.wav"
-        bsp.Play_Playlist({missing}, 80, False)
-        Assert.Contains(Errs, Function(s) s.Contains("gone.wav"))
-        Assert.Empty(Played)
-        Assert.Equal(BASSActive.BASS_ACTIVE_STOPPED, CType(bsp.prBASS_ACTIVE, BASSActive))
+    Sub Playlist_NamingMissingFile_SkipsIt_AndPlaysTheRest()
+        Dim missing = Dir & "Media/gone.wav", a = Wav(Dir & "Media/a.wav", 1.0)
+        bsp.Play_Playlist({missing, a}, 80, False)
+        Assert.Empty(Errs)
+        Assert.Equal({Dir & "Media a.wav  Index: 0"}, Played)
+        Assert.Equal(BASSActive.BASS_ACTIVE_PLAYING, CType(bsp.prBASS_ACTIVE, BASSActive))
     End Sub
 
     <Fact>
