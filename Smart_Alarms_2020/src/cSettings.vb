@@ -273,6 +273,8 @@ Public Class cSettings
 
                 Catch ex As Exception
                 End Try
+                If HolidaysFilename Is Nothing Then HolidaysFilename = "No Holidays.Hol"
+                If AudioDeviceName Is Nothing Then AudioDeviceName = ""
             Else
                 Reset(Prog_Kind)
             End If

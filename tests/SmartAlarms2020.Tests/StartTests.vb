@@ -20,4 +20,19 @@ Public Class StartTests
             f.Dispose()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub OlderShorterSettingFileLoadsAndSavesAgain()
+        Dim settingFile As String = Path.GetTempFileName()
+        Dim settings As New cSettings
+        settings.Reset(Prog_Kind)
+        settings.SaveSettings(settingFile)
+        ' A file written before the holidays file name was kept, on line 31.
+        File.WriteAllText(settingFile, String.Join(vbCrLf, File.ReadAllText(settingFile).Split({vbCrLf}, StringSplitOptions.None).Take(25)))
+        settings = New cSettings
+        settings.LoadSettingFromFile(settingFile)
+        settings.SaveSettings(settingFile)
+        Assert.Contains("~String~No Holidays", File.ReadAllText(settingFile))
+        File.Delete(settingFile)
+    End Sub
 End Class
