@@ -39,9 +39,9 @@ Public Class frmEditEmergencySoundEvent
         If (FileDiaolg.ShowDialog() = DialogResult.OK) Then
             Dim StrTemp As String = FileDiaolg.FileName
             Dim CopyFile As Boolean = False
-            ' Any chosen path containing the folder path as text counts as already inside it, and
+            ' A file whose own folder is the sounds folder counts as already inside it, and
             ' no copy is offered.
-            If Not StrTemp.Contains(FileDiaolg.InitialDirectory) Then 'פילו מספריה אחרת
+            If Not String.Equals(IO.Path.GetFullPath(IO.Path.GetDirectoryName(StrTemp)).TrimEnd("\"c), IO.Path.GetFullPath(FileDiaolg.InitialDirectory).TrimEnd("\"c), StringComparison.OrdinalIgnoreCase) Then 'פילו מספריה אחרת
                 ' vbOKCancel (1) plus vbAbortRetryIgnore (2) gives 3, the Yes/No/Cancel button
                 ' set, so comparing with vbYes works; No or Cancel keeps the previous file.
                 If MsgBox(cDictionary.SelectValue("הקובץ הנבחר הוא מספריה אחרת. העתק לספריית המדיה?", InterfaceLanguage), vbOKCancel + vbAbortRetryIgnore + vbMsgBoxRtlReading) <> vbYes Then
@@ -95,6 +95,10 @@ Public Class frmEditEmergencySoundEvent
 
         End Set
     End Property
+
+    Private Sub frmEditEmergencySoundEvent_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        StopPlay()
+    End Sub
 
     Private Sub frmEditEmergencySoundEvent_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 

@@ -91,6 +91,19 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub ClosingTheEmergencySoundWindowStopsItsPreview()
+        Dim list As ucEmergency = Main.ucMain1.ucEmergency1
+        Dim playing As Boolean
+        list.SelRowIndex = 0
+        Answering(DialogResult.Yes, Sub(w)
+                                        CType(w, frmEditEmergencySoundEvent).btnPlay.PerformClick()
+                                        playing = bsp.prBASS_ACTIVE = Un4seen.Bass.BASSActive.BASS_ACTIVE_PLAYING
+                                    End Sub, Sub() list.tsbEditEvent.PerformClick())
+        Assert.True(playing)
+        Assert.Equal(Un4seen.Bass.BASSActive.BASS_ACTIVE_STOPPED, CType(bsp.prBASS_ACTIVE, Un4seen.Bass.BASSActive))
+    End Sub
+
+    <Fact>
     Public Sub MusicButtonPlaysEachSongOfTheFolderInTurn()
         Dim music As String = Path.Combine(Path.GetTempPath(), "music_" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(music)
