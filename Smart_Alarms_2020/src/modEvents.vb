@@ -157,7 +157,7 @@ Module modEvents
 		For n As Int16 = 0 To DvEvents.Count - 1
 			With DvEvents.Item(n)
 				DoTriggerEvent = True
-				DoTriggerEvent = .Item(ModCivilDate.CivilDateToDay(selCivilDate, TP.nTimeZone).ToString)
+				DoTriggerEvent = .Item("w" & ModCivilDate.CivilDateToDay(selCivilDate, TP.nTimeZone).ToString)
 
 				If DoTriggerEvent Then
 					IsHoliday = modHolidaysNew.Is_Holiday_New(selCivilDate)
@@ -551,7 +551,7 @@ Module modEvents
 	Friend Function GetDaysOfWeekString(ByVal drv As DataRowView) As String
 		Dim retStr As String = ""
 		For n As Int16 = 1 To 7
-			If drv.Item(n.ToString) = True Then
+			If drv.Item("w" & n.ToString) = True Then
 				retStr = retStr & n.ToString
 			End If
 		Next
@@ -561,7 +561,7 @@ Module modEvents
 	Friend Function GetDaysOfWeekString(ByVal dr As DataRow) As String
 		Dim retStr As String = ""
 		For n As Int16 = 1 To 7
-			If dr.Item(n.ToString) = True Then
+			If dr.Item("w" & n.ToString) = True Then
 				retStr = retStr & n.ToString
 			End If
 		Next
