@@ -30,7 +30,7 @@ Public Class ucEmergency
         Set(ByVal value As Byte)
             InterfaceLanguage = value
             setColumnsCaptions()
-            Select Case pSettings.InterfaceLanguage
+            Select Case InterfaceLanguage
                 Case _
                     cLanguage.Hebrew
                     Me.RightToLeft = Windows.Forms.RightToLeft.Yes
@@ -168,7 +168,7 @@ Public Class ucEmergency
         End With
     End Sub
     Private Sub tsbEditEvent_Click(sender As Object, e As EventArgs) Handles tsbEditEvent.Click
-        If SelRowIndex >= 0 And dtEmergencySounds.Rows.Count > 0 Then
+        If SelRowIndex >= 0 And dtEmergencySounds.Rows.Count > 0 And SelRowIndex < dvEmergencySounds.Count Then
 
             EditEvent_Sub(dvEmergencySounds.Item(SelRowIndex))
         End If
@@ -359,7 +359,7 @@ Public Class ucEmergency
 
         ' Checked before the prompt. The question is always asked, but a row is removed only with
         ' a valid selection and a Yes answer.
-        b = SelRowIndex >= 0 And dvEmergencySounds.Count > 0
+        b = SelRowIndex >= 0 And dvEmergencySounds.Count > 0 And SelRowIndex < dvEmergencySounds.Count
         Dim result As Integer, EventName As String
 
         Try

@@ -104,6 +104,23 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub DeletingTheLastEmergencySoundLeavesNothingSelectedToDeleteOrEdit()
+        Dim list As ucEmergency = Main.ucMain1.ucEmergency1
+        Dim saved As String = MainPath & "Emergency Sounds/EmergencySounds.txt", shipped As String = File.ReadAllText(saved)
+        Dim count As Integer = dvEmergencySounds.Count
+        Try
+            ' The added sound is selected and sorts last.
+            Answering(DialogResult.Yes, Sub(w) CType(w, frmEditEmergencySoundEvent).btnOK.PerformClick(), Sub() list.tsbAddEvent.PerformClick())
+            Answering(DialogResult.Yes, Nothing, Sub() list.tsbDeleteEvent.PerformClick())
+            Answering(DialogResult.Yes, Nothing, Sub() list.tsbDeleteEvent.PerformClick())
+            Answering(DialogResult.Yes, Nothing, Sub() list.tsbEditEvent.PerformClick())
+            Assert.Equal(count, dvEmergencySounds.Count)
+        Finally
+            File.WriteAllText(saved, shipped)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub MusicButtonPlaysEachSongOfTheFolderInTurn()
         Dim music As String = Path.Combine(Path.GetTempPath(), "music_" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(music)
