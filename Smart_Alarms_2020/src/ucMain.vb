@@ -541,12 +541,17 @@ Public Class ucMain
             If Now.TimeOfDay.TotalSeconds > LastSecond + 60 Then
                 LastSecond = Now.TimeOfDay.TotalSeconds
                 If frmMain.conState = States.Real_Time_State Or frmMain.conState = States.Simulation_State Then
-                    ' Forced to 0 so the grid lookup below has a valid row. The field stays 0
-                    ' until the next refresh, and AudioFilesIndexChanged_Sub writes to that row.
+                    ' Forced to 0 so the grid lookup below reads the first row when the grid has
+                    ' one. The field stays 0 until the next refresh, and AudioFilesIndexChanged_Sub
+                    ' writes to that row.
                     If FirstEnableEvent < 0 Then
                         FirstEnableEvent = 0
                     End If
-                    WriteProtocolRow(FileName_Or_DirName, message, ucEvents1.dgEvents.Item("EventText", FirstEnableEvent).Value)
+                    Dim eventText As Object = ""
+                    If FirstEnableEvent < ucEvents1.dgEvents.Rows.Count Then
+                        eventText = ucEvents1.dgEvents.Item("EventText", FirstEnableEvent).Value
+                    End If
+                    WriteProtocolRow(FileName_Or_DirName, message, eventText)
                 End If
             End If
 
