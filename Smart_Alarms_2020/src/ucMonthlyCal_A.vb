@@ -541,14 +541,14 @@ Public Class ucMonthlyCal_A
                 myHebDate = CivilDateToHebrew_Date(MyCivilDate, myPlace.nTimeZone)
                 ' The Hebrew year list starts at 5751, so the index is Year - 5751. For example,
                 ' 5781 gives index 30.
-                Me.cmbHyear.SelectedIndex = CInt(myHebDate.Year - 1 - 5750)
+                Me.cmbHyear.SelectedIndex = Math.Max(-1, CInt(myHebDate.Year - 1 - 5750))
                 ' The month list must be rebuilt for the new year before a month index is
                 ' selected, because the number of months comes from HebMonthsCount and can differ
                 ' between years.
                 setHmonthNames(myHebDate.Year)
                 ' Year + 3760 - 5750 is Year - 1990, matching the civil list built from 5751 -
                 ' 3761 = 1990. For example, 2020 gives index 30.
-                cmbLyear.SelectedIndex = CInt(MyCivilDate.Year + 3760 - 5750)
+                cmbLyear.SelectedIndex = Math.Max(-1, CInt(MyCivilDate.Year + 3760 - 5750))
 
                 cmbLmonth.SelectedIndex = CInt(MyCivilDate.Month - 1)
                 cmbHmonth.SelectedIndex = CInt(myHebDate.Month - 1)
@@ -798,6 +798,7 @@ Public Class ucMonthlyCal_A
 
             Dim SelCivilDate As CSS.Civil_Date = MyCivilDate
             SelCivilDate.Month = CShort(cmbLmonth.SelectedIndex + 1)
+            If SelCivilDate.Day > MonthDays(SelCivilDate.Year, SelCivilDate.Month) Then SelCivilDate.Day = MonthDays(SelCivilDate.Year, SelCivilDate.Month)
 
             RaiseEvent CivilDate_Changed(SelCivilDate, sender.GetType)
 
