@@ -232,6 +232,7 @@ Public Class ucOneDay
             Dim g As Graphics
             g = Graphics.FromImage(bm)
             PaintMe(g, sHebDay, sDescription, bIsChagOrShabat)
+            g.Dispose()
             Return bm
         End Get
     End Property
@@ -284,12 +285,13 @@ Public Class ucOneDay
 
         HDay = ModHebDate.CivilDateToHebrew_Date(myCivilDate, myPlace.nSummer + myPlace.nTimeZone)
 
-        ' Only English (0) and Hebrew set sHebDay. Any other language keeps the value from the
-        ' previous call.
+        ' Hebrew shows the day in Hebrew letters. Every other language shows it as a number.
         Select Case InterfaceLanguage
             Case 0 : sHebDay = HDay.Day.ToString
             Case lHebrew
                 sHebDay = StringsFunctions.Gim(HDay.Day, False)
+            Case Else
+                sHebDay = HDay.Day.ToString
         End Select
         sHebDate = StringsFunctions.Gim(HDay.Day, True) & " " & ModHebDate.HebMonthName(HDay.Year, HDay.Month) & " " & StringsFunctions.Gim(HDay.Year, True)
 
@@ -392,9 +394,11 @@ Public Class ucOneDay
         DataTypes = Split(L(2), vbTab)
         Dim i, J As Short
         For i = 0 To UBound(FieldsName)
-            ' Only a repeat of the immediately preceding name is renamed. "X","X" becomes
-            ' "X","XA".
-            If i > 0 AndAlso FieldsName(i) = FieldsName(i - 1) Then FieldsName(i) &= "A"
+            ' A name already used by an earlier column gets "A" appended until it is unique.
+            ' "X","X" becomes "X","XA".
+            Do While ConvertTextToDataTable.Columns.Contains(FieldsName(i))
+                FieldsName(i) &= "A"
+            Loop
             Dim myType As Type = Type.GetType("System.String")
             Try
                 ' A name such as "Int32" becomes System.Int32. An unknown name returns Nothing and
@@ -473,7 +477,10 @@ Public Class ucOneDay
     Private Sub DrawTextOnRectangle(ByRef grObj As Graphics, ByVal Rect As RectangleF, ByVal Txt As String, ByVal MinFontSize As Single, ByVal MaxFontSize As Single, ByVal FontName As String, ByVal Rtl As Boolean, ByVal Alignment As ContentAlignment, ByVal Bold As Boolean, ByVal SelForeColor As Color)
         Dim FontSty As System.Drawing.FontStyle
         If Bold Then FontSty = Drawing.FontStyle.Bold Else FontSty = Drawing.FontStyle.Regular
-        Dim s1 As SizeF = grObj.MeasureString(Txt, New Font(FontName, MaxFontSize, FontSty))
+        Dim s1 As SizeF
+        Using ftMax As New Font(FontName, MaxFontSize, FontSty)
+            s1 = grObj.MeasureString(Txt, ftMax)
+        End Using
         ' The font size follows both rectangle sides, the smaller one wins, and then it is
         ' clamped. For example, with a maximum of 30 and a 26 x 202 rectangle: height gives
         ' 30*202/60 = 101 and width gives 1.4*30*26/120 = 9.1, so 9.1 point is used.
@@ -521,7 +528,12 @@ Public Class ucOneDay
 
         ' Text is skipped when its size is 6 point or less, unless the cell is in max-letter mode.
         ' A minimum size of 3 does not force text to appear.
-        If ft1.Size > 6 Or myIsMaxLetterSize Then grObj.DrawString(Txt, ft1, New SolidBrush(SelForeColor), NewX, NewY, sf)
+        If ft1.Size > 6 Or myIsMaxLetterSize Then
+            Using br As New SolidBrush(SelForeColor)
+                grObj.DrawString(Txt, ft1, br, NewX, NewY, sf)
+            End Using
+        End If
+        ft1.Dispose()
 
     End Sub
     Private Function CheckMinMax(ByVal NewFontSize As Single, ByVal MinFontSize As Single, ByVal MaxFontSize As Single) As Single
@@ -607,6 +619,7 @@ Public Class ucOneDay
                 Gr.DrawLine(pen1, From, 0, From, H)
                 From = WeekRect.X
                 Gr.DrawLine(pen1, From, 0, From, H)
+                pen1.Dispose()
             End If
 
             ' Out-of-month cells get only the background and the dividers.
