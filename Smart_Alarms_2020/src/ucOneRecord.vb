@@ -11,6 +11,7 @@ Public Class ucOneRecord
     Private my_On_Building As Boolean
     Private myEventIndex As Int16
     Private myIsPassed As Boolean
+    Private myResizeFont As Drawing.Font
 
     Public Property prEventIndex() As Int16
         Get
@@ -165,12 +166,15 @@ Public Class ucOneRecord
         Set(ByVal Value As String)
 
             myIconFileName = Value
+            Dim oldImage As Drawing.Image = pctIcon.Image
 
             Try
 
                 ' A missing or unloadable file falls back to the built-in icon.
                 If (New IO.FileInfo(myIconFileName)).Exists Then
-                    pctIcon.Image = Drawing.Image.FromFile(myIconFileName)
+                    Using img As Drawing.Image = Drawing.Image.FromFile(myIconFileName)
+                        pctIcon.Image = New Drawing.Bitmap(img)
+                    End Using
 
                 Else
                     pctIcon.Image = My.Resources.SA_ICON
@@ -180,6 +184,7 @@ Public Class ucOneRecord
                 pctIcon.Image = My.Resources.SA_ICON
 
             End Try
+            If oldImage IsNot Nothing AndAlso oldImage IsNot pctIcon.Image Then oldImage.Dispose()
 
         End Set
     End Property
@@ -209,13 +214,18 @@ Public Class ucOneRecord
 
             ' The font is 35% of the panel height, e.g. 161 gives 56.35 points. Both labels get
             ' it, which replaces any font set through prFont.
-            lblTime.Font = New Drawing.Font(lblTime.Font.FontFamily, CSng(35 * pnlDown.Height / 100), Drawing.FontStyle.Bold)
+            Dim oldResizeFont As Drawing.Font = myResizeFont
+            myResizeFont = New Drawing.Font(lblTime.Font.FontFamily, CSng(35 * pnlDown.Height / 100), Drawing.FontStyle.Bold)
+            lblTime.Font = myResizeFont
             ' The width is measured from a fixed sample string, so it does not change with the
             ' actual times.
-            Dim w As Int32 = (Me.CreateGraphics.MeasureString("55:55 - 55:555 ", lblTime.Font).Width)
-            lblTime.Width = w
+            Using g As Drawing.Graphics = Me.CreateGraphics
+                Dim w As Int32 = (g.MeasureString("55:55 - 55:555 ", lblTime.Font).Width)
+                lblTime.Width = w
+            End Using
 
             lblText.Font = lblTime.Font
+            If oldResizeFont IsNot Nothing Then oldResizeFont.Dispose()
 
         End If
     End Sub
