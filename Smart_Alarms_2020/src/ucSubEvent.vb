@@ -274,7 +274,7 @@ Public Class ucSubEvent
                 End If
             End With
         Catch ex As Exception
-            ex = ex
+            MsgBox(ex.Message)
         End Try
     End Sub
 
