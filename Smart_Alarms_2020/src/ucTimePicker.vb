@@ -28,6 +28,10 @@ Public Class ucTimePicker
                 ' 1.00:00:00, stored as 00:00:00.
                 Me.myTime = Me.myTime.Add(New TimeSpan(Me.myTime.Days * -1, 0, 0, 0))
             End If
+            ' Stepping below 00:00:00 wraps to the previous day, e.g. -00:00:01 becomes 23:59:59.
+            If Me.myTime < TimeSpan.Zero Then
+                Me.myTime = Me.myTime.Add(New TimeSpan(1, 0, 0, 0))
+            End If
 
             With Me.myTime
                 ' Two-digit padding matches MaxLength 2 on each box, e.g. 7 shows as "07".
@@ -56,8 +60,8 @@ Public Class ucTimePicker
     ''' <param name="sender">Font Selected</param>
     Sub setFonts(sender As Object)
         ' Font objects for day light and focus
-        Dim objFontDayLight As New Font("Arial", 11, FontStyle.Regular)
-        Dim objFontFocused As New Font("Arial", 11, FontStyle.Bold)
+        Static objFontDayLight As New Font("Arial", 11, FontStyle.Regular)
+        Static objFontFocused As New Font("Arial", 11, FontStyle.Bold)
         'Set days light font to normal
         txtHours.Font = objFontDayLight
         txtMinutes.Font = objFontDayLight
