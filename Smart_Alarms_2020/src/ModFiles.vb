@@ -571,7 +571,9 @@ Public Module ModFiles
             TypesString = Split(Lines(NextRow), vbTab)
         End If
         For n = 0 To UBound(FieldsString)
-            If n > 0 AndAlso FieldsString(n) = FieldsString(n - 1) Then FieldsString(n) &= "A"
+            Do While Dt.Columns.Contains(FieldsString(n))
+                FieldsString(n) &= "A"
+            Loop
 
             Dim DataType As System.Type = Type.GetType("System.String")
             Try
