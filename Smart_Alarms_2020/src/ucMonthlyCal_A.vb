@@ -798,7 +798,7 @@ Public Class ucMonthlyCal_A
 
             Dim SelCivilDate As CSS.Civil_Date = MyCivilDate
             SelCivilDate.Month = CShort(cmbLmonth.SelectedIndex + 1)
-            If SelCivilDate.Day > MonthDays(SelCivilDate.Year, SelCivilDate.Month) Then SelCivilDate.Day = MonthDays(SelCivilDate.Year, SelCivilDate.Month)
+            SelCivilDate.Day = Math.Min(SelCivilDate.Day, MonthDays(SelCivilDate.Year, SelCivilDate.Month))
 
             RaiseEvent CivilDate_Changed(SelCivilDate, sender.GetType)
 

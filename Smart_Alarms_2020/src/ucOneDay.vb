@@ -287,7 +287,6 @@ Public Class ucOneDay
 
         ' Hebrew shows the day in Hebrew letters. Every other language shows it as a number.
         Select Case InterfaceLanguage
-            Case 0 : sHebDay = HDay.Day.ToString
             Case lHebrew
                 sHebDay = StringsFunctions.Gim(HDay.Day, False)
             Case Else
