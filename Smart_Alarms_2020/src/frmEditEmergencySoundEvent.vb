@@ -64,8 +64,6 @@ Public Class frmEditEmergencySoundEvent
     End Sub
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
-        ' Stops any preview so it does not keep playing after the dialog closes.
-        bsp.CloseClip()
         IsOkExit = True
         Me.Close()
     End Sub
@@ -97,6 +95,8 @@ Public Class frmEditEmergencySoundEvent
     End Property
 
     Private Sub frmEditEmergencySoundEvent_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        ' Stops any preview, on OK or the close box, so it does not keep playing after the dialog
+        ' closes.
         StopPlay()
     End Sub
 
