@@ -3,9 +3,10 @@
 ' the program gives a client record, the feedback mail and the grace counter kept in the registry.
 Public Class LicenceTests
 
-    ' frmMain's own status logic (chk_Status_By_Client_Details_Str) applied to a record.
+    ' frmMain's own status logic (chk_Status_By_Client_Details_Str) applied to a record. The main
+    ' window is the default instance, as the controls that reach it through frmMain expect.
     Private Shared Function Status(record As String) As String
-        Using f As New frmMain
+        Using f As frmMain = Smart_Alarms_2020.My.MyProject.Forms.frmMain
             Dim m As MethodInfo = GetType(frmMain).GetMethod("chk_Status_By_Client_Details_Str", BindingFlags.NonPublic Or BindingFlags.Instance)
             Return CStr(m.Invoke(f, New Object() {record, 0.0F}))
         End Using
@@ -81,7 +82,7 @@ Public Class LicenceTests
         pSettings.Request_Sended = False
         pSettings.ContactName = "Dana" : pSettings.MailAddress = "dana@school.org" : pSettings.PhoneNum = ""
         Dim afterRefusal As String = "not shown"
-        Using f As New frmMain
+        Using f As frmMain = Smart_Alarms_2020.My.MyProject.Forms.frmMain
             f.prClientId = "001122334455"
             Answering(DialogResult.OK, Sub(w)
                                            Dim offer As frmOfferLicence = CType(w, frmOfferLicence)
@@ -90,6 +91,8 @@ Public Class LicenceTests
                                            offer.uc1.txtPhoneNum.Text = "050-1234567"
                                            offer.btnLicenceRequest.PerformClick()
                                        End Sub, Sub() f.conClientStatus = "Status_Unregistered")
+            ' Hidden as the program's closing hides it; see MainWindowTests.Dispose.
+            f.NotifyIconWarning.Visible = False
         End Using
         Assert.Equal("None False False 0", afterRefusal)
         Assert.True(pSettings.Request_Sended)

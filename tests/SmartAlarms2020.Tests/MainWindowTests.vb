@@ -24,6 +24,12 @@ Public Class MainWindowTests
     End Sub
 
     Sub Dispose() Implements IDisposable.Dispose
+        ' Under Mono a disposed window leaves its tray icons behind, and one still shown fails at
+        ' exit, so the licence check that the load starts ends first and its icon is hidden.
+        Do While Main.tmrCheckClientStatus.Enabled
+            Application.DoEvents()
+        Loop
+        Main.NotifyIconWarning.Visible = False
         Main.conState = States.Real_Time_State
         Main.Dispose()
         myFilename = ""

@@ -15,7 +15,7 @@ Public Class SirenTests
         ' The settings as frmMain's load reads them from the exe folder (no Setting.txt: the defaults).
         MainPath = AppDomain.CurrentDomain.BaseDirectory
         pSettings.LoadSettingFromFile(MainPath & "Setting.txt")
-        Using f As New frmMain
+        Using f As frmMain = Smart_Alarms_2020.My.MyProject.Forms.frmMain
             f.conAlarmYishuvName = "תל אביב"
             ' Areas are matched as whole names: one that only contains the chosen name is not it.
             Answer(f, "{""data"": [""באר שבע"", ""תל אביב - יפו""]}")
