@@ -253,7 +253,7 @@ Partial Public Class frmOptions
             p.StartInfo.FileName = MainPath & "TeamViewerQS_he.exe"
             p.Start()
         Catch ex As Exception
-            p.Kill()
+            p.Dispose()
 
         End Try
 
@@ -278,7 +278,7 @@ Partial Public Class frmOptions
             p.StartInfo.FileName = MainPath & "CleverSign.pdf"
             p.Start()
         Catch ex As Exception
-            p.Kill()
+            p.Dispose()
         End Try
     End Sub
 

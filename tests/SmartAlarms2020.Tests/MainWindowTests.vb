@@ -127,6 +127,22 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub SupportButtonWithoutItsProgramRaisesNothing()
+        ' A folder without the bundled support program; the options window saves its settings there.
+        MainPath = Path.Combine(Path.GetTempPath(), "support_" & Guid.NewGuid.ToString("N")) & "/"
+        Directory.CreateDirectory(MainPath)
+        Dim failure As Exception = Nothing
+        Answering(DialogResult.OK, Sub(w)
+                                       Try
+                                           CType(w, frmOptions).btnTeamViewer.PerformClick()
+                                       Catch ex As Exception
+                                           failure = ex
+                                       End Try
+                                   End Sub, Sub() Main.tsbOption.PerformClick())
+        Assert.Null(failure)
+    End Sub
+
+    <Fact>
     Public Sub MusicButtonPlaysEachSongOfTheFolderInTurn()
         Dim music As String = Path.Combine(Path.GetTempPath(), "music_" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(music)
