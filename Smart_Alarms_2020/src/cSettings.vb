@@ -232,7 +232,7 @@ Public Class cSettings
                     SetValue(Strs(38), MailAddress)
                     SetValue(Strs(39), PhoneNum)
                     Try
-                        SetValue(Strs(40), Comments) : Comments = "- - -"
+                        SetValue(Strs(40), Comments)
                         SetValue(Strs(41), AlarmSoundFileName)
                         SetValue(Strs(42), AlarmAreaName)
                         SetValue(Strs(43), AlarmTestAddress)

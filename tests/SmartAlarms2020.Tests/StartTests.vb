@@ -35,4 +35,17 @@ Public Class StartTests
         Assert.Contains("~String~No Holidays", File.ReadAllText(settingFile))
         File.Delete(settingFile)
     End Sub
+
+    <Fact>
+    Public Sub SavedCommentsLoadAgain()
+        Dim settingFile As String = Path.GetTempFileName()
+        Dim settings As New cSettings
+        settings.Reset(Prog_Kind)
+        settings.Comments = "Bells in both buildings"
+        settings.SaveSettings(settingFile)
+        settings = New cSettings
+        settings.LoadSettingFromFile(settingFile)
+        Assert.Equal("Bells in both buildings", settings.Comments)
+        File.Delete(settingFile)
+    End Sub
 End Class
