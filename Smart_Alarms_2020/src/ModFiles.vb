@@ -250,7 +250,7 @@ Public Module ModFiles
                              ShowProcess, 500, True, FileIO.UICancelOption.DoNothing)
             Return True
         Catch ex As Exception
-            If ShowErrMsg Then MsgBox(ex.Message & vbCrLf & "Username: " & Username & vbCrLf & "Password: " & Password & vbCrLf & "FileName: " & FileName)
+            If ShowErrMsg Then MsgBox(ex.Message & vbCrLf & "Username: " & Username & vbCrLf & "FileName: " & FileName)
             Return False
         End Try
     End Function
@@ -691,7 +691,7 @@ Public Module ModFiles
     ''' fields per line fit. A longer line, or fewer than 30 lines after the marker, jumps to the
     ''' error handler, and rows read so far stay filled.
     ''' </summary>
-    Public Sub ReadDataFileTabDelimited(FileName As String, ByRef DataArr(,) As String, ErrorCase As Boolean)
+    Public Sub ReadDataFileTabDelimited(FileName As String, ByRef DataArr(,) As String, ByRef ErrorCase As Boolean)
         ReDim DataArr(35, 14)
         On Error GoTo L0
         ErrorCase = False
