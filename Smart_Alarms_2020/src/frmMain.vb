@@ -917,7 +917,7 @@ Public Class frmMain
             Newapp.StartInfo.FileName = MainPath + "UpdateProgram.exe"
             Newapp.Start()
         Catch ex As Exception
-            Newapp.Kill()
+            Newapp.Dispose()
         End Try
     End Sub
 
